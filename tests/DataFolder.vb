@@ -1,0 +1,41 @@
+Imports System.Data.SQLite
+
+''' <summary>
+''' Makes a data folder from the shipped schema (Data\*.sql) and points the program at it the way
+''' the start does: NetData.api where getLocalPath looks for it, naming a new folder whose POSData
+''' holds the five databases.
+''' </summary>
+Module DataFolder
+
+    Public Function Make() As String
+        Dim root As String = Path.Combine(Path.GetTempPath(), "regit-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(root, "POSData"))
+        Dim schema As String = Path.Combine(TestContext.CurrentContext.TestDirectory, "Data")
+        For Each name As String In {"RPOS", "Inventory", "Receipts", "History", "System"}
+            Using conn As New SQLiteConnection("Data Source=" & Path.Combine(root, "POSData", name & ".db3"))
+                conn.Open()
+                Using cmd As New SQLiteCommand(File.ReadAllText(Path.Combine(schema, name & ".sql")), conn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+        Next
+        ' getLocalPath drops the last 20 characters of the running executable's path.
+        Dim exe As String = Application.ExecutablePath
+        Dim localPath As String = Left(exe, Len(exe) - 20)
+        Directory.CreateDirectory(localPath)
+        File.WriteAllText(localPath & "/NetData.api", root & vbCrLf)
+        pubTrainMode = ""
+        Return root
+    End Function
+
+    ''' <summary>Runs SQL on one of the folder's databases.</summary>
+    Public Sub Execute(root As String, database As String, sql As String)
+        Using conn As New SQLiteConnection("Data Source=" & Path.Combine(root, "POSData", database))
+            conn.Open()
+            Using cmd As New SQLiteCommand(sql, conn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+End Module
