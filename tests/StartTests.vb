@@ -1,6 +1,29 @@
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class StartTests
 
+    Private root As String
+
+    ''' <summary>The program's default form instances, as MainModule reaches them.</summary>
+    Private ReadOnly Property Forms As RegitExpress1.My.MyProject.MyForms
+        Get
+            Return RegitExpress1.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>Starts the program's main form on a new data folder made from the schema.</summary>
+    Private Sub Start()
+        root = DataFolder.Make()
+        DataFolder.Execute(root, "RPOS.db3", "UPDATE Variables SET StringVar = 'Color [A=255, R=10, G=120, B=30]' WHERE Vsys = 10254")
+        Forms.MainCR.Show()
+        Application.DoEvents()
+    End Sub
+
+    <TearDown>
+    Public Sub CloseForms()
+        Forms.MM.Close()
+        Forms.MainCR.Close()
+    End Sub
+
     <Test>
     Public Sub SettingsLoadFromSQLite()
         Dim root As String = DataFolder.Make()
@@ -10,6 +33,36 @@ Public Class StartTests
         GetAllSYSVariables(1)
         Assert.AreEqual(7, sys(33))
         Assert.AreEqual(9, pass(5))
+    End Sub
+
+    <Test>
+    Public Sub StartLoadsSettingsColoursAndExpiry()
+        Start()
+        Assert.AreEqual(Drawing.Color.FromArgb(255, 10, 120, 30), Forms.MainCR.Panel3.BackColor)
+        Assert.AreEqual("DATE:", pubRcptWords(0))
+        Assert.AreEqual("Expired", Forms.MainCR.Label8.Text)
+    End Sub
+
+    <Test>
+    Public Sub CustomerDisplayOpensWithTheStartsValues()
+        Start()
+        Assert.IsTrue(Forms.MM.Visible)
+        Assert.AreEqual("Description", Forms.MM.dgv1.Columns(0).HeaderText)
+        Assert.AreEqual(16, Forms.MM.dgv1.Font.Size)
+        Assert.AreEqual(30, Forms.MM.dgv1.RowTemplate.Height)
+    End Sub
+
+    <Test>
+    Public Sub ReceiptSetupSaveIsReadBackAtTheNextStart()
+        Start()
+        Dim setup As zReceiptSetup = Forms.zReceiptSetup
+        setup.Show()
+        setup.TextBox1.Text = "Corner Shop"
+        setup.Button1.PerformClick()
+        wpinvoice(0) = ""
+        CloseForms()
+        Forms.MainCR.Show()
+        Assert.AreEqual("Corner Shop", wpinvoice(0))
     End Sub
 
 End Class
