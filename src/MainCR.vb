@@ -11,6 +11,8 @@ Public Class MainCR
         ' The shared data folder; the loaders add pubTrainMode and the file name directly. The
         ' SQLite library opens the file itself, so the folder takes this system's separator.
         pubConnectionWithFolder = "Data Source=" & POSPath.Replace("\", IO.Path.DirectorySeparatorChar)
+        ' The local folders (TempData, TrnsFiles) that the main form sets up.
+        CreateARTable(POSPath, 3)
         GetAllSYSVariables(0)
         GetAllSYSVariables(1)
         GetAllAlphaVariables(0)

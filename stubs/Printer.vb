@@ -1,6 +1,7 @@
 ' Stand-in for the VB6 Printer object of Visual Basic Power Packs, which is not to be had on Mono.
 ' It prints to the default printer that SelectPrinter chose when the Printer was created: each
-' Print call is one line, and EndDoc appends the document's lines, in order, to that printer's
+' Print call is one line, after a line naming the font where the font differs from the last line's,
+' and EndDoc appends the document's lines, in order, to that printer's
 ' file in the PrintSpooler folder.
 Imports System.IO
 Imports System.Drawing
@@ -16,6 +17,7 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6
 
         Private ReadOnly printerName As String = Global.RegitExpress1.PrintSpooler.DefaultPrinter
         Private ReadOnly lines As New List(Of String)
+        Private lastFont As String = ""
 
         ''' <summary>Prints one line of the arguments; a TAB(n) argument moves on to column n.</summary>
         Public Sub Print(ByVal ParamArray args As Object())
@@ -27,6 +29,9 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6
                     line &= CStr(arg)
                 End If
             Next
+            Dim font As String = "[font " & FontName & " " & FontSize & If(FontBold, " bold", "") & "]"
+            If font <> lastFont Then lines.Add(font)
+            lastFont = font
             lines.Add(line)
         End Sub
 

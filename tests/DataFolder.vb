@@ -28,6 +28,21 @@ Module DataFolder
         Return root
     End Function
 
+    ''' <summary>Starts the program's main form on a new data folder, after the given SQL has run on RPOS.db3.</summary>
+    Public Function Start(Optional rposSql As String = "") As String
+        Dim root As String = Make()
+        If rposSql <> "" Then Execute(root, "RPOS.db3", rposSql)
+        RegitExpress1.My.MyProject.Forms.MainCR.Show()
+        Application.DoEvents()
+        Return root
+    End Function
+
+    ''' <summary>Closes the forms that the start opened.</summary>
+    Public Sub [Stop]()
+        RegitExpress1.My.MyProject.Forms.MM.Close()
+        RegitExpress1.My.MyProject.Forms.MainCR.Close()
+    End Sub
+
     ''' <summary>Runs SQL on one of the folder's databases.</summary>
     Public Sub Execute(root As String, database As String, sql As String)
         Using conn As New SQLiteConnection("Data Source=" & Path.Combine(root, "POSData", database))

@@ -12,16 +12,12 @@ Public Class StartTests
 
     ''' <summary>Starts the program's main form on a new data folder made from the schema.</summary>
     Private Sub Start()
-        root = DataFolder.Make()
-        DataFolder.Execute(root, "RPOS.db3", "UPDATE Variables SET StringVar = 'Color [A=255, R=10, G=120, B=30]' WHERE Vsys = 10254")
-        Forms.MainCR.Show()
-        Application.DoEvents()
+        root = DataFolder.Start("UPDATE Variables SET StringVar = 'Color [A=255, R=10, G=120, B=30]' WHERE Vsys = 10254")
     End Sub
 
     <TearDown>
     Public Sub CloseForms()
-        Forms.MM.Close()
-        Forms.MainCR.Close()
+        DataFolder.Stop()
     End Sub
 
     <Test>
