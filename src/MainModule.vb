@@ -1485,7 +1485,7 @@ RetryRead:
         ' Skipped for slips (rtype 2) and printed only when bitCheck(128, 1) is True.
         If bitCheck(128, 1) = True And rtype <> 2 Then
 
-            Dim preFILE1 As String = LocalPath & "\poslogo.bmp"
+            Dim preFILE1 As String = System.IO.Path.Combine(LocalPath, "poslogo.bmp")
             Dim FILE1 As System.Drawing.Bitmap = New System.Drawing.Bitmap(preFILE1)
             ' With ScaleMode 3 the Printer measures in pixels, so the left offset is 4 pixels per
             ' unit of sys(130), e.g. 10 gives 40; sys(129) blank lines follow the image.

@@ -171,7 +171,7 @@ Module ModuleEmail
             ' from (5,5) in 10-point Courier New.
             g.FillRectangle(bgSolidBrush, 0, 0, width, bmpHeight)
             g.DrawString(rcpt, font, solidBrush, point)
-            bmp.Save(LocalPath & "\TempData\rcpt" & pubRandomstr & ".jpg", Imaging.ImageFormat.Jpeg)
+            bmp.Save(System.IO.Path.Combine(LocalPath, "TempData", "rcpt" & pubRandomstr & ".jpg"), Imaging.ImageFormat.Jpeg)
             font.Dispose()
             solidBrush.Dispose()
             bgSolidBrush.Dispose()
