@@ -52,6 +52,7 @@ Public Class EmailTests
 
     <Test>
     Public Sub ReceiptArrivesAsAJpegNamedByTheTransaction()
+        Directory.CreateDirectory(GetLocalPlusFolderandSlash())
         File.WriteAllLines(GetLocalPlusFolderandSlash() & "temprcpt.api", {"Widget", "TOTAL"})
         pubEmailOutAddress = "customer@example.com"
         TNumString = "1001"
