@@ -20,6 +20,14 @@ Public Class MainCR
         MultMonitorWords()
         ReceiptWords()
         SetAllColors()
+        ' The system's money and number settings, read by the entry checks, the price format and
+        ' the transaction file.
+        With Globalization.CultureInfo.CurrentCulture
+            pubCulturalInfo = .Name
+            pubCurrency = .NumberFormat.CurrencySymbol
+            pubDecimalDivider = .NumberFormat.CurrencyDecimalSeparator
+            pubNonCurrencyDecimalDivider = .NumberFormat.NumberDecimalSeparator
+        End With
         GetSetDefaultEntryContants()
         Label8.Text = GetExpireDateString()
 
