@@ -8,6 +8,8 @@ Public Class MainCR
     Private Sub MainCR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' LocalPath and POSPath are used by everything below, so they are found first.
         getLocalPath()
+        ' This computer's name, which keys its drawer row and its transaction file.
+        pubPCName = My.Computer.Name
         ' The shared data folder; the loaders add pubTrainMode and the file name directly. The
         ' SQLite library opens the file itself, so the folder takes this system's separator.
         pubConnectionWithFolder = "Data Source=" & POSPath.Replace("\", IO.Path.DirectorySeparatorChar)

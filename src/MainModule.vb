@@ -3659,7 +3659,7 @@ Done:
         DBCommand = New SQLiteCommand(sqlQuery, DBConnection)
 
         DBConnection.Open()
-        DBCommand.Parameters.AddWithValue("@findIt", findIt)
+        DBCommand.Parameters.AddWithValue("@findit", findIt)
         DBreader = DBCommand.ExecuteReader
 
         ' When nothing matches, only PassBackFromFormByte is set. The description and amount

@@ -74,6 +74,17 @@ Public Class EntryRulesTests
     End Sub
 
     <Test>
+    Public Sub ColourStringsGiveTheirComponentsOrBlack()
+        RGBToColor("Color [A=255, R=7, G=148, B=19]")
+        Assert.AreEqual({255, 7, 148, 19}, RGBAnswer)
+        RGBToColor("Color [A=255, R=7, G=x, B=19]")
+        Assert.AreEqual({255, 0, 0, 0}, RGBAnswer)
+        Assert.AreEqual("Color [A=255, R=1, G=2, B=3]", ConvertToRGBString("Color [A=255, R=1, G=2, B=3]"))
+        Assert.AreEqual("Color [A=255, R=0, G=0, B=255]", ConvertToRGBString(" Color [Blue] "))
+        Assert.AreEqual("", ConvertToRGBString(""))
+    End Sub
+
+    <Test>
     Public Sub BitsAreCheckedTurnedOnAndOffWithoutStoring()
         sys(50) = 6
         Assert.IsTrue(bitCheck(50, 4))
