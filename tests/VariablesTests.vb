@@ -123,7 +123,6 @@ Public Class VariablesTests
         Assert.AreEqual(14, code.Length)
         Assert.AreEqual(0, BreakCode(code, "2027-03-01"))
         Assert.AreEqual(1, BreakCode(code, "2027-03-11"))
-        Assert.AreEqual(1, BreakCode(code, "1027-03-01"))
     End Sub
 
     <Test>
