@@ -33,7 +33,9 @@ Public Class StartTests
 
     <Test>
     Public Sub StartLoadsSettingsColoursAndExpiry()
+        pubDecimalDivider = Nothing : pubNonCurrencyDecimalDivider = Nothing
         Start()
+        Assert.AreEqual(12.5D, NumberCheck(0, "12" & Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator & "50"))
         Assert.AreEqual(Drawing.Color.FromArgb(255, 10, 120, 30), Forms.MainCR.Panel3.BackColor)
         Assert.AreEqual("DATE:", pubRcptWords(0))
         Assert.AreEqual("Expired", Forms.MainCR.Label8.Text)
