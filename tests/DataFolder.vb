@@ -53,4 +53,18 @@ Module DataFolder
         End Using
     End Sub
 
+    ''' <summary>The first column of each row a query on one of the folder's databases gives.</summary>
+    Public Function Query(root As String, database As String, sql As String) As Object()
+        Dim values As New List(Of Object)
+        Using conn As New SQLiteConnection("Data Source=" & Path.Combine(root, "POSData", database))
+            conn.Open()
+            Using reader As SQLiteDataReader = New SQLiteCommand(sql, conn).ExecuteReader()
+                While reader.Read()
+                    values.Add(reader(0))
+                End While
+            End Using
+        End Using
+        Return values.ToArray()
+    End Function
+
 End Module

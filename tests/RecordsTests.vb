@@ -1,5 +1,3 @@
-Imports System.Data.SQLite
-
 ''' <summary>Drawers, period clearing, look-ups and transaction records in the data folder's databases.</summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class RecordsTests
@@ -17,19 +15,6 @@ Public Class RecordsTests
     Public Sub CloseForms()
         DataFolder.Stop()
     End Sub
-
-    Private Function Column(database As String, sql As String) As Object()
-        Dim values As New List(Of Object)
-        Using conn As New SQLiteConnection("Data Source=" & Path.Combine(root, "POSData", database))
-            conn.Open()
-            Using reader As SQLiteDataReader = New SQLiteCommand(sql, conn).ExecuteReader()
-                While reader.Read()
-                    values.Add(reader(0))
-                End While
-            End Using
-        End Using
-        Return values.ToArray()
-    End Function
 
     <Test>
     Public Sub ASaleThenAReturnMoveTheDrawerBalances()
@@ -53,7 +38,7 @@ Public Class RecordsTests
         CheckifDrawerExists()
         CheckifDrawerExists()
         DataFolder.Execute(root, "Inventory.db3", "INSERT INTO DrawersNet(ComputerName) VALUES ('TILL2'); INSERT INTO DrawersNet(ComputerName, Line5) VALUES ('TILL3', 1)")
-        Assert.AreEqual({My.Computer.Name, "TILL2", "TILL3"}, Column("Inventory.db3", "SELECT ComputerName FROM DrawersNet ORDER BY rowid"))
+        Assert.AreEqual({My.Computer.Name, "TILL2", "TILL3"}, DataFolder.Query(root, "Inventory.db3", "SELECT ComputerName FROM DrawersNet ORDER BY rowid"))
         wptend(0) = 20 : wptend(2) = 7 : pubChange = 5
         PutDrawersNet(0)
         PutDrawersNet(0)
@@ -67,7 +52,7 @@ Public Class RecordsTests
         CheckifExistsProduct("DrawerCheck", 0)
         Assert.AreEqual(3D, PassBackFromFormDecimal)
         PutDrawersNet(3)
-        Assert.AreEqual({0D, 0D, 0D}, Column("Inventory.db3", "SELECT Line0 + Line2 + Line5 FROM DrawersNet").Select(Function(v) CDec(v)).ToArray())
+        Assert.AreEqual({0D, 0D, 0D}, DataFolder.Query(root, "Inventory.db3", "SELECT Line0 + Line2 + Line5 FROM DrawersNet").Select(Function(v) CDec(v)).ToArray())
     End Sub
 
     <Test>
@@ -79,25 +64,25 @@ Public Class RecordsTests
             "INSERT INTO Customers(CustomerCode, MonthToDateSales, YearToDateSales, YearReturns, LifeSales, AppreciationVisits) VALUES ('C', 1, 2, 2, 4, 5)")
         PutClearSales(3, "March")
         PutClearSales(0, "")
-        Assert.AreEqual({0D, 151D, 0D, 330D}, Column("Inventory.db3", "SELECT CurrentTotals FROM SalesTotals WHERE Record IN (5, 150, 310, 329) ORDER BY Record").Select(Function(v) CDec(v)).ToArray())
-        Assert.AreEqual(151L, Column("Inventory.db3", "SELECT March FROM SalesTotals WHERE Record = 150")(0))
+        Assert.AreEqual({0D, 151D, 0D, 330D}, DataFolder.Query(root, "Inventory.db3", "SELECT CurrentTotals FROM SalesTotals WHERE Record IN (5, 150, 310, 329) ORDER BY Record").Select(Function(v) CDec(v)).ToArray())
+        Assert.AreEqual(151L, DataFolder.Query(root, "Inventory.db3", "SELECT March FROM SalesTotals WHERE Record = 150")(0))
         Assert.AreEqual(330D, GetIfCleared(1))
         Assert.AreEqual(0D, GetIfCleared(0))
         PutClearSales(1, "")
         Assert.AreEqual(0D, GetIfCleared(1))
-        Assert.AreEqual(251L, Column("Inventory.db3", "SELECT CurrentTotals FROM SalesTotals WHERE Record = 250")(0))
+        Assert.AreEqual(251L, DataFolder.Query(root, "Inventory.db3", "SELECT CurrentTotals FROM SalesTotals WHERE Record = 250")(0))
         PutClearSales(2, "")
-        Assert.AreEqual(0L, Column("Inventory.db3", "SELECT SUM(CurrentTotals) FROM SalesTotals")(0))
+        Assert.AreEqual(0L, DataFolder.Query(root, "Inventory.db3", "SELECT SUM(CurrentTotals) FROM SalesTotals")(0))
         PutClearEmployee(1)
-        Assert.AreEqual("0 0 3 4", Column("Inventory.db3", "SELECT DaySales || ' ' || MonthSales || ' ' || YearSales || ' ' || LifeSales FROM Employee")(0))
+        Assert.AreEqual("0 0 3 4", DataFolder.Query(root, "Inventory.db3", "SELECT DaySales || ' ' || MonthSales || ' ' || YearSales || ' ' || LifeSales FROM Employee")(0))
         PutClearEmployee(3)
-        Assert.AreEqual("0 0 3 0", Column("Inventory.db3", "SELECT DaySales || ' ' || MonthSales || ' ' || YearSales || ' ' || LifeSales FROM Employee")(0))
+        Assert.AreEqual("0 0 3 0", DataFolder.Query(root, "Inventory.db3", "SELECT DaySales || ' ' || MonthSales || ' ' || YearSales || ' ' || LifeSales FROM Employee")(0))
         PutClearProducts(2)
-        Assert.AreEqual("0 0 0 4", Column("Inventory.db3", "SELECT DayQty || ' ' || MonthQty || ' ' || YearSales || ' ' || LifeSales FROM Products")(0))
+        Assert.AreEqual("0 0 0 4", DataFolder.Query(root, "Inventory.db3", "SELECT DayQty || ' ' || MonthQty || ' ' || YearSales || ' ' || LifeSales FROM Products")(0))
         PutClearCustomers(1)
-        Assert.AreEqual("0 0 0 4 5", Column("Inventory.db3", "SELECT MonthToDateSales || ' ' || YearToDateSales || ' ' || YearReturns || ' ' || LifeSales || ' ' || AppreciationVisits FROM Customers")(0))
+        Assert.AreEqual("0 0 0 4 5", DataFolder.Query(root, "Inventory.db3", "SELECT MonthToDateSales || ' ' || YearToDateSales || ' ' || YearReturns || ' ' || LifeSales || ' ' || AppreciationVisits FROM Customers")(0))
         PutClearCustomers(3)
-        Assert.AreEqual("4 0", Column("Inventory.db3", "SELECT LifeSales || ' ' || AppreciationVisits FROM Customers")(0))
+        Assert.AreEqual("4 0", DataFolder.Query(root, "Inventory.db3", "SELECT LifeSales || ' ' || AppreciationVisits FROM Customers")(0))
     End Sub
 
     <Test>
@@ -111,7 +96,7 @@ Public Class RecordsTests
             Dim keys As String = If(t.Item4 = "", "", If(t.Item4.Contains("Sequence"), "1, 1, ", "'1', "))
             DataFolder.Execute(root, t.Item1, $"INSERT INTO {t.Item2}({t.Item4}{t.Item3}) VALUES ({keys}'2026-01-01'), ({keys}'2026-03-01'), ({keys}'2026-06-01')")
             PutClearPastQuery(clearWhat, "2026-03-01")
-            Assert.AreEqual({"2026-06-01"}, Column(t.Item1, $"SELECT {t.Item3} FROM {t.Item2}"), t.Item2)
+            Assert.AreEqual({"2026-06-01"}, DataFolder.Query(root, t.Item1, $"SELECT {t.Item3} FROM {t.Item2}"), t.Item2)
         Next
     End Sub
 
@@ -190,7 +175,7 @@ Public Class RecordsTests
         pubInternationalTnum = 1002
         LinesInTrans = 1 : wpDes(1) = "Other"
         PutInternational()
-        Assert.AreEqual({"2026-12-25", "2026-12-25", "2026-12-25"}, Column("Receipts.db3", "SELECT TDate FROM International"))
+        Assert.AreEqual({"2026-12-25", "2026-12-25", "2026-12-25"}, DataFolder.Query(root, "Receipts.db3", "SELECT TDate FROM International"))
         LinesInTrans = 2 : CustCode = "" : PubEmployIDReturning = ""
         Array.Clear(wpDes, 0, 3) : Array.Clear(wpDes2, 0, 3) : Array.Clear(WPunit, 0, 3)
         pubInternationalTnum = 1001
@@ -206,10 +191,10 @@ Public Class RecordsTests
         DataFolder.Execute(root, "Inventory.db3", "INSERT INTO Customers(CustomerCode, LifeSales) VALUES ('C', 4)")
         CreateARTable("\POSData\", 2)
         CreateARTable("\POSData\", 2)
-        Assert.AreEqual({"C 4 0"}, Column("Inventory.db3", "SELECT CustomerCode || ' ' || LifeSales || ' ' || EmailCode FROM Customers"))
-        Assert.AreEqual({0L}, Column("Receipts.db3", "SELECT COUNT(*) FROM International"))
-        Assert.AreEqual({"PaidToAccount"}, Column("History.db3", "SELECT name FROM pragma_table_info('TransactionLog') WHERE name = 'PaidToAccount'"))
-        Assert.AreEqual({"SerialNumber"}, Column("History.db3", "SELECT name FROM pragma_table_info('ProductHistory') WHERE name = 'SerialNumber'"))
+        Assert.AreEqual({"C 4 0"}, DataFolder.Query(root, "Inventory.db3", "SELECT CustomerCode || ' ' || LifeSales || ' ' || EmailCode FROM Customers"))
+        Assert.AreEqual({0L}, DataFolder.Query(root, "Receipts.db3", "SELECT COUNT(*) FROM International"))
+        Assert.AreEqual({"PaidToAccount"}, DataFolder.Query(root, "History.db3", "SELECT name FROM pragma_table_info('TransactionLog') WHERE name = 'PaidToAccount'"))
+        Assert.AreEqual({"SerialNumber"}, DataFolder.Query(root, "History.db3", "SELECT name FROM pragma_table_info('ProductHistory') WHERE name = 'SerialNumber'"))
         Directory.Delete(LocalPath & "/TempData", True)
         CreateARTable("\POSData\", 3)
         Assert.IsTrue(Directory.Exists(LocalPath & "/TempData") And Directory.Exists(LocalPath & "/TrnsFiles"))

@@ -14,13 +14,6 @@ Public Class VariablesTests
         DataFolder.Stop()
     End Sub
 
-    Private Function Scalar(database As String, sql As String) As Object
-        Using conn As New System.Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(root, "POSData", database))
-            conn.Open()
-            Return New System.Data.SQLite.SQLiteCommand(sql, conn).ExecuteScalar()
-        End Using
-    End Function
-
     <Test>
     Public Sub ReceiptWordsAreSavedAndLoadedOnlyInCustomMode()
         sys(111) = 1
@@ -51,7 +44,7 @@ Public Class VariablesTests
         DataFolder.Execute(root, "RPOS.db3", "UPDATE Variables SET StringVar = '' WHERE Vsys BETWEEN 10253 AND 10258")
         RegitColors(0) = ""
         GetAllAlphaVariables(0)
-        Assert.AreEqual("Color[A=255, R=77, G=148, B=219] ", Scalar("RPOS.db3", "SELECT StringVar FROM Variables WHERE Vsys = 10254"))
+        Assert.AreEqual("Color[A=255, R=77, G=148, B=219] ", DataFolder.Query(root, "RPOS.db3", "SELECT StringVar FROM Variables WHERE Vsys = 10254")(0))
         Assert.AreEqual(Drawing.Color.FromArgb(255, 77, 148, 219), RegitExpress1.My.MyProject.Forms.MainCR.Panel3.BackColor)
     End Sub
 
@@ -73,7 +66,7 @@ Public Class VariablesTests
     Public Sub TransactionAndReportCountersStepAndAreStored()
         pubTNumInteger = 41
         Assert.AreEqual(42, GetNextTransNumber(0))
-        Assert.AreEqual(42L, Scalar("RPOS.db3", "SELECT IntegerVar FROM Variables WHERE Vsys = 10007"))
+        Assert.AreEqual(42L, DataFolder.Query(root, "RPOS.db3", "SELECT IntegerVar FROM Variables WHERE Vsys = 10007")(0))
         Assert.AreEqual(41, GetNextTransNumber(1))
         pubTNumInteger = 0
         GetAllAlphaVariables(0)
@@ -93,7 +86,7 @@ Public Class VariablesTests
         Assert.AreEqual(1, sys(96))
         PutStandby(4)
         Assert.AreEqual(0, sys(96))
-        Assert.AreEqual(0L, Scalar("RPOS.db3", "SELECT ByteVar FROM Variables WHERE Vsys = 96"))
+        Assert.AreEqual(0L, DataFolder.Query(root, "RPOS.db3", "SELECT ByteVar FROM Variables WHERE Vsys = 96")(0))
     End Sub
 
     <Test>
@@ -111,7 +104,7 @@ Public Class VariablesTests
         Assert.AreEqual({"2027-06-01", "1"}, {getExpirationDate(0), getExpirationDate(3)})
         pubExpired = 1
         PutExpirationDate("", "", 12, "")
-        Assert.AreEqual(1L, Scalar("System.db3", "SELECT ByteVar FROM Variables WHERE Vsys = 9"))
+        Assert.AreEqual(1L, DataFolder.Query(root, "System.db3", "SELECT ByteVar FROM Variables WHERE Vsys = 9")(0))
         PutExpirationDate("", "x", 30, "code3")
         Assert.AreEqual({"", "2026-12-25", "code3", "1"}, {getExpirationDate(0), getExpirationDate(1), getExpirationDate(2), getExpirationDate(3)})
         Assert.AreEqual("Expired", GetExpireDateString())
