@@ -33,7 +33,7 @@ Public Class MM
             ' starts at 645, just past the grid.
             PictureBox1.Left = Me.Width / 2 + 145
             ' Image.FromFile keeps the file open for as long as the image is in use.
-            Dim img As Image = Image.FromFile(LocalPath & "\Images\" & PubLocalMMImage)
+            Dim img As Image = Image.FromFile(System.IO.Path.Combine(LocalPath, "Images", PubLocalMMImage))
             PictureBox1.Image = img
             PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
         Else

@@ -48,6 +48,19 @@ Public Class StartTests
         Assert.AreEqual("Description", Forms.MM.dgv1.Columns(0).HeaderText)
         Assert.AreEqual(16, Forms.MM.dgv1.Font.Size)
         Assert.AreEqual(30, Forms.MM.dgv1.RowTemplate.Height)
+        Assert.IsFalse(Forms.MM.PictureBox1.Visible)
+    End Sub
+
+    <Test>
+    Public Sub CustomerDisplayShowsThePictureThatRow10262Names()
+        getLocalPath()
+        Directory.CreateDirectory(Path.Combine(LocalPath, "Images"))
+        Using picture As New Drawing.Bitmap(40, 30)
+            picture.Save(Path.Combine(LocalPath, "Images", "mm.png"), Drawing.Imaging.ImageFormat.Png)
+        End Using
+        DataFolder.Start("UPDATE Variables SET StringVar = 'mm.png' WHERE Vsys = 10262")
+        Assert.IsTrue(Forms.MM.PictureBox1.Visible)
+        Assert.AreEqual(New Drawing.Size(40, 30), Forms.MM.PictureBox1.Image.Size)
     End Sub
 
     <Test>
