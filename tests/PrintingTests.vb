@@ -30,9 +30,26 @@ Public Class PrintingTests
         wpProductNum(2) = "B7" : wpDes(2) = "Gadget" : wpQuantity(2) = 1
         PrintPickList()
         CollectionAssert.AreEqual({"[font Courier New 7.4]", " ",
-            "DATE: " & Now.ToLongDateString(), "TIME: " & Strings.Format(Now, "Medium Time"), " ",
+            "DATE: " & Now.ToLongDateString(), MediumTime(), " ",
             "A12-Widget-3", "Locate: Shelf 4", " ", "B7-Gadget-1", " ", " ", " ", "."}, Printed())
     End Sub
+
+    <Test>
+    Public Sub NarrowPickListPrintsTheMediumDateAndEachItemOnTwoLines()
+        DataFolder.Execute(root, "Inventory.db3", "INSERT INTO Products(ProductCode, DescriptionOne, Location) VALUES ('A12', 'Widget', 'Shelf 4')")
+        sys(116) = 3 : pubAlternateFontSize = 6.5D
+        LinesInTrans = 1
+        wpProductNum(1) = "A12" : wpDes(1) = "Widget" : wpQuantity(1) = 3
+        PrintPickList()
+        CollectionAssert.AreEqual({"[font Courier New 6.5 bold]", " ",
+            "DATE: " & Now.Day.ToString("00") & "-" & MonthName(Now.Month, True) & "-" & (Now.Year Mod 100).ToString("00"),
+            MediumTime(), " ", "Widget", "A12-3", "Locate: Shelf 4", " ", " ", " ", "."}, Printed())
+    End Sub
+
+    ''' <summary>The pick list's time line: 12-hour hours and minutes with AM/PM.</summary>
+    Private Function MediumTime() As String
+        Return "TIME: " & ((Now.Hour + 11) Mod 12 + 1).ToString("00") & ":" & Now.Minute.ToString("00") & If(Now.Hour < 12, " AM", " PM")
+    End Function
 
     <Test>
     Public Sub CustomerReceiptReprintTakesItsHeaderFromTheFile()
