@@ -201,6 +201,8 @@ Public Class zReceiptSetup
         Select Case e.KeyChar
             Case Chr(13)
                 e.Handled = True
+                ' Taking the focus runs the focused box's LostFocus, which stages its value.
+                Button1.Focus()
                 Button1_Click(sender, New System.EventArgs)
             Case Chr(27)
                 e.Handled = True

@@ -76,4 +76,20 @@ Public Class StartTests
         Assert.AreEqual("Corner Shop", wpinvoice(0))
     End Sub
 
+    <Test>
+    Public Sub ReceiptSetupEnterSavesTheDrawerCodeTypedInTheFocusedBox()
+        Start()
+        Dim setup As zReceiptSetup = Forms.zReceiptSetup
+        setup.Show()
+        setup.TabControl1.SelectedTab = setup.TabPage4
+        setup.TextBox8.Focus()
+        setup.TextBox8.Text = "27"
+        ' Enter as the focused box receives it (WM_CHAR); KeyPreview passes it to the form.
+        GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(setup.TextBox8, {Message.Create(setup.TextBox8.Handle, &H102, New IntPtr(13), IntPtr.Zero)})
+        Application.DoEvents()
+        Assert.IsFalse(setup.Visible)
+        Assert.AreEqual(27, sys(121))
+    End Sub
+
 End Class
