@@ -24,6 +24,7 @@ Module ModuleEmail
         Dim attachment As System.Net.Mail.Attachment
 
         Dim fromAddress As New MailAddress(pubFromEmailAddress)
+        Dim built As Boolean = False
         Try
             SmtpMail.Host = pubSMTP
             SmtpMail.UseDefaultCredentials = False
@@ -109,14 +110,14 @@ Module ModuleEmail
             ElseIf TypeEm = 1 Then
                 myMail.To.Add(pubToEmailAddress)
             End If
+            built = True
 
         Catch ex As Exception
-            ' An error while building the message is only shown, and the send below is still
-            ' attempted.
+            ' An error while building the message is shown, and the message is not sent.
             MessageBox.Show(ex.Message & " In Sub SendEmail", "Error", MessageBoxButtons.OK)
         End Try
         Try
-            SmtpMail.Send(myMail)
+            If built Then SmtpMail.Send(myMail)
 
 
         Catch ex As System.Net.Mail.SmtpException
@@ -125,8 +126,10 @@ Module ModuleEmail
 
         Finally
             ' The suffix is cleared whether or not the send succeeded, so the next receipt needs a
-            ' new PutImage call.
+            ' new PutImage call. Disposing the message closes its attached files.
             pubRandomstr = ""
+            myMail.Dispose()
+            SmtpMail.Dispose()
 
 
         End Try
@@ -172,16 +175,16 @@ Module ModuleEmail
             g.FillRectangle(bgSolidBrush, 0, 0, width, bmpHeight)
             g.DrawString(rcpt, font, solidBrush, point)
             bmp.Save(System.IO.Path.Combine(LocalPath, "TempData", "rcpt" & pubRandomstr & ".jpg"), Imaging.ImageFormat.Jpeg)
+            System.Windows.Forms.Application.DoEvents()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message & "In Sub Put Image.", "Error", MessageBoxButtons.OK)
+
+        Finally
             font.Dispose()
             solidBrush.Dispose()
             bgSolidBrush.Dispose()
             g.Dispose()
             bmp.Dispose()
-            System.Windows.Forms.Application.DoEvents()
-        Catch ex As System.Net.Mail.SmtpException
-            MessageBox.Show(ex.Message & "In Sub Put Image.", "Error", MessageBoxButtons.OK)
-
-        Finally
         End Try
 
 

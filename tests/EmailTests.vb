@@ -77,4 +77,12 @@ Public Class EmailTests
         CollectionAssert.AreEqual({"EMdmsr.txt", "dayqty.csv"}, Attached(message))
     End Sub
 
+    <Test>
+    Public Sub ReportsAreNotSentWhenAPickedReportIsMissing()
+        File.WriteAllText(POSPath & "EMdmsr.txt", "sales")
+        File.Delete(LocalPath & "/TempData/dayqty.csv")
+        CollectionAssert.AreEqual({"Error"}, Dialogs.Captions(Sub() sendEmail(1)))
+        Assert.IsEmpty(Directory.GetFiles(Path.Combine(mailDir, "new")))
+    End Sub
+
 End Class
