@@ -74,6 +74,11 @@ Public Class MM
 
     End Sub
 
+    Private Sub MM_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ' Releases the picture's file, which Image.FromFile keeps open.
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
+    End Sub
+
     Private Sub MM_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseClick
         ' Every click or double-click on this display hands keyboard focus back to TextBox1 on
         ' MainCR.

@@ -814,13 +814,12 @@ End Function
 
         Dim SQLConnection As New SQLiteConnection(ConnectionString)
         Dim SelectCommand As New SQLiteCommand(selectSQL, SQLConnection)
-        ' Open and ExecuteReader run before the Try, so a failure there goes straight to the
-        ' caller with no message box, and OverWriteWithLocalVars is not called.
-        SQLConnection.Open()
-
-        Dim aReader As SQLiteDataReader = SelectCommand.ExecuteReader()
+        Dim aReader As SQLiteDataReader = Nothing
         Dim locVSys = 0
         Try
+            ' A failure to open or query is shown like a failing row, and Finally still closes.
+            SQLConnection.Open()
+            aReader = SelectCommand.ExecuteReader()
             'whichVars=0                            'sys() variables
             'whichVars=1                            'pass() variables
             'whichVars=2 this is for bytevars 94-99 only 
@@ -849,7 +848,7 @@ End Function
             MessageBox.Show(ex.Message & vbNewLine & vbNewLine & "At:  RETwo-41 ", ErrTitle)
         Finally
             SelectCommand.Dispose()
-            aReader.Close()
+            If aReader IsNot Nothing Then aReader.Close()
             SQLConnection.Close()
             ' Placed in Finally so the local overrides are always applied after the main load,
             ' even if reading failed, and even for whichVars 1, which touched only pass. Running
@@ -870,11 +869,11 @@ End Function
 
         Dim SQLConnection As New SQLiteConnection(ConnectionString)
         Dim SelectCommand As New SQLiteCommand(selectSQL, SQLConnection)
-        SQLConnection.Open()
-
-        Dim aReader As SQLiteDataReader = SelectCommand.ExecuteReader()
+        Dim aReader As SQLiteDataReader = Nothing
         Dim locVSys = 0
         Try
+            SQLConnection.Open()
+            aReader = SelectCommand.ExecuteReader()
             While aReader.Read()
                 locVSys = NulltoInteger(aReader.Item("Vsys"))
 
@@ -925,7 +924,7 @@ End Function
             MessageBox.Show(ex.Message & vbNewLine & vbNewLine & "At:  RETwo-42 ", ErrTitle)
         Finally
             SelectCommand.Dispose()
-            aReader.Close()
+            If aReader IsNot Nothing Then aReader.Close()
             SQLConnection.Close()
         End Try
     End Sub
