@@ -379,11 +379,11 @@ Partial Module MainModule
                      "A Negative account balance indicates that the customer has a credit balance."
     Public Const Retrys As Integer = 1000
     ''' <summary>
-    ''' Added to the end of every connection string built by the loaders. Despite its name, it
-    ''' carries only the SQLite busy_timeout setting, which makes a connection wait up to 1000 ms on
-    ''' a locked database instead of failing at once. Changing Retrys does not change this literal.
+    ''' Added to the end of every connection string to the shared databases. It carries the SQLite
+    ''' busy_timeout setting, which makes a connection wait up to 1000 ms on a locked database
+    ''' instead of failing at once. Changing Retrys does not change this literal.
     ''' </summary>
-    Public Const pubConnectwithPassword As String = ";busy_timeout=1000" 'Retrys 
+    Public Const pubConnectWithBusyTimeout As String = ";busy_timeout=1000" 'Retrys 
 
     '2.4.403 sys146
     Public Looking As Integer = 0
@@ -798,7 +798,7 @@ End Function
         ' The settings database path is the shared folder, then the training-mode prefix, then
         ' "RPOS.db3", then the busy-timeout suffix, so training mode reads and writes a different
         ' file.
-        ConnectionString = pubConnectionWithFolder & pubTrainMode & "RPOS.db3" & pubConnectwithPassword
+        ConnectionString = pubConnectionWithFolder & pubTrainMode & "RPOS.db3" & pubConnectWithBusyTimeout
 
         'whichVars=2 this is for bytevars 94-99 only 
         If whichVars = 0 Then
@@ -864,7 +864,7 @@ End Function
     Sub OverWriteWithLocalVars()
         Dim selectSQL As String = ""
 
-        Dim ConnectionString As String = pubConnectionWithFolder & pubTrainMode & "RPOS.db3" & pubConnectwithPassword
+        Dim ConnectionString As String = pubConnectionWithFolder & pubTrainMode & "RPOS.db3" & pubConnectWithBusyTimeout
         selectSQL = "SELECT * FROM Variables WHERE Vsys >=10201 and Vsys < 10250"
 
         Dim SQLConnection As New SQLiteConnection(ConnectionString)
@@ -956,7 +956,7 @@ End Function
     Public Sub GetAllAlphaVariables(ByVal special As Byte)
         Dim dbcmd As SQLiteCommand
         Dim dbconx As SQLiteConnection
-        Dim databasename As String = pubConnectionWithFolder & pubTrainMode & "RPOS.db3;busy_timeout=1000"
+        Dim databasename As String = pubConnectionWithFolder & pubTrainMode & "RPOS.db3" & pubConnectWithBusyTimeout
         Dim reader As SQLiteDataReader
         Dim SelectString As String = "SELECT * FROM Variables WHERE Vsys > 10000 and Vsys < 11000"
         If special = 1 Then
@@ -1194,7 +1194,7 @@ RetryRead:
     Public Function GetNextTransNumber(ByVal AddorSubtract As Byte) As Integer
         Dim sqlString As String = "UPDATE Variables Set IntegerVar = @IntegerVar WHERE Vsys = @Vsys"
         Dim sqlVsys As Integer = 10007
-        Dim databasename As String = pubConnectionWithFolder & pubTrainMode & "RPOS.db3;busy_timeout=1000"
+        Dim databasename As String = pubConnectionWithFolder & pubTrainMode & "RPOS.db3" & pubConnectWithBusyTimeout
         Dim connection As SQLiteConnection = New SQLiteConnection(databasename)
 
 
@@ -1317,7 +1317,7 @@ RetryRead:
         Else
             ReceiptString = "SELECT * FROM ReceiptCopys WHERE TransNumber = @TransNumber"
         End If
-        databasename = pubConnectionWithFolder & pubTrainMode & "Receipts.db3;busy_timeout=1000"
+        databasename = pubConnectionWithFolder & pubTrainMode & "Receipts.db3" & pubConnectWithBusyTimeout
 
         dbconx = New SQLiteConnection(databasename)
         dbcmd = New SQLiteCommand(ReceiptString, dbconx)
@@ -1711,7 +1711,7 @@ Done:
         Dim DRead As SQLiteDataReader
         Dim SQLStatement As String
 
-        connString = pubConnectionWithFolder & pubTrainMode & "Inventory.db3;busy_timeout=1000"
+        connString = pubConnectionWithFolder & pubTrainMode & "Inventory.db3" & pubConnectWithBusyTimeout
         SQLStatement = "SELECT * FROM Products WHERE ProductCode = @ProductCode"
 
         Conn = New SQLiteConnection(connString)
@@ -1806,7 +1806,7 @@ Done:
         ' The file name is pubTrainMode placed directly in front of "RPOS.db3", after
         ' pubConnectionWithFolder, so changing pubTrainMode before the call switches which
         ' database file these settings are written to.
-        ConstStr = pubConnectionWithFolder & pubTrainMode & "RPOS.db3;busy_timeout=1000"
+        ConstStr = pubConnectionWithFolder & pubTrainMode & "RPOS.db3" & pubConnectWithBusyTimeout
         CntConn = New SQLiteConnection(ConstStr)
         ' Open and BeginTransaction sit outside the Try. A failure to open the file or start the
         ' transaction goes straight to the caller, without the message box and without the Finally
@@ -3082,7 +3082,7 @@ Done:
         Dim dbCats As System.Data.SQLite.SQLiteCommand
         Dim dbCon As System.Data.SQLite.SQLiteConnection
         Dim Connection1 As String =
-       pubConnectionWithFolder & pubTrainMode & "Inventory.db3;busy_timeout=1000"
+       pubConnectionWithFolder & pubTrainMode & "Inventory.db3" & pubConnectWithBusyTimeout
 
         dbCon = New SQLiteConnection(Connection1)
         dbCon.Open()
@@ -3148,7 +3148,7 @@ Done:
         Dim dbCats As System.Data.SQLite.SQLiteCommand
         Dim dbCon As System.Data.SQLite.SQLiteConnection
         Dim Connection1 As String =
-       pubConnectionWithFolder & pubTrainMode & "Inventory.db3;busy_timeout=1000"
+       pubConnectionWithFolder & pubTrainMode & "Inventory.db3" & pubConnectWithBusyTimeout
         Dim tempnum As Integer
 
         SQLString = "SELECT * FROM Drawers"
@@ -3207,7 +3207,7 @@ Done:
         Dim SQLString As String
         Dim dbCats As System.Data.SQLite.SQLiteCommand
         Dim dbCon As System.Data.SQLite.SQLiteConnection
-        Dim Connection1 As String = pubConnectionWithFolder & pubTrainMode & "Inventory.db3;busy_timeout=1000"
+        Dim Connection1 As String = pubConnectionWithFolder & pubTrainMode & "Inventory.db3" & pubConnectWithBusyTimeout
 
         dbCon = New SQLiteConnection(Connection1)
         ' If ClearWhat is not 0 to 3, this statement runs with no WHERE clause and clears every
@@ -3255,7 +3255,7 @@ Done:
         Dim dbCats As System.Data.SQLite.SQLiteCommand
         Dim dbCon As System.Data.SQLite.SQLiteConnection
         Dim Connection1 As String =
-       pubConnectionWithFolder & pubTrainMode & "Inventory.db3;busy_timeout=1000"
+       pubConnectionWithFolder & pubTrainMode & "Inventory.db3" & pubConnectWithBusyTimeout
 
         dbCon = New SQLiteConnection(Connection1)
         SQLString = "UPDATE Employee SET DaySales = 0"
@@ -3313,7 +3313,7 @@ Done:
         Dim sqlQuery As String
 
         'in the Pos path
-        Dim ConnectionString As String = pubConnectionWithFolder & pubTrainMode & "Inventory.db3;busy_timeout=1000"
+        Dim ConnectionString As String = pubConnectionWithFolder & pubTrainMode & "Inventory.db3" & pubConnectWithBusyTimeout
         DBConnection = New SQLiteConnection(ConnectionString)
 
         sqlQuery = "UPDATE Products SET DayQty=0,DaySales=0"
@@ -3365,7 +3365,7 @@ Done:
         Dim FaultInstance1 As Exception
         Dim sqlQuery As String
 
-        Dim ConnectionString As String = pubConnectionWithFolder & pubTrainMode & "Inventory.db3;busy_timeout=1000"
+        Dim ConnectionString As String = pubConnectionWithFolder & pubTrainMode & "Inventory.db3" & pubConnectWithBusyTimeout
         DBConnection = New SQLiteConnection(ConnectionString)
 
         'clear from year
@@ -3416,7 +3416,7 @@ Done:
         sqlQuery = "UPDATE Variables Set IntegerVar = @IntegerVar WHERE Vsys = @Vsys"
 
 
-        Dim ConnectionString As String = pubConnectionWithFolder & pubTrainMode & "RPOS.db3;busy_timeout=1000"
+        Dim ConnectionString As String = pubConnectionWithFolder & pubTrainMode & "RPOS.db3" & pubConnectWithBusyTimeout
         DBConnection = New SQLiteConnection(ConnectionString)
 
         ' The counter goes up before the write is tried, so the in-memory value keeps the increase
@@ -3516,7 +3516,7 @@ Done:
             BytVar = 1
         End If
 
-        Dim ConnectionString As String = pubConnectionWithFolder & pubTrainMode & "RPOS.db3;busy_timeout=1000"
+        Dim ConnectionString As String = pubConnectionWithFolder & pubTrainMode & "RPOS.db3" & pubConnectWithBusyTimeout
         DBConnection = New SQLiteConnection(ConnectionString)
 
         Try
@@ -3568,11 +3568,11 @@ Done:
         ' Inventory.db3. The database chosen here must match the table chosen below.
         Select Case ClearWhat
             Case 0, 5, 6 'receipts, saved sales, international
-                DBConnectionString = pubConnectionWithFolder & pubTrainMode & "Receipts.db3;busy_timeout=1000"
+                DBConnectionString = pubConnectionWithFolder & pubTrainMode & "Receipts.db3" & pubConnectWithBusyTimeout
             Case 1, 2, 4 'productHistory, transactionLog, cardInfo and 
-                DBConnectionString = pubConnectionWithFolder & pubTrainMode & "History.db3;busy_timeout=1000"
+                DBConnectionString = pubConnectionWithFolder & pubTrainMode & "History.db3" & pubConnectWithBusyTimeout
             Case 3 'tax
-                DBConnectionString = pubConnectionWithFolder & pubTrainMode & "Inventory.db3;busy_timeout=1000"
+                DBConnectionString = pubConnectionWithFolder & pubTrainMode & "Inventory.db3" & pubConnectWithBusyTimeout
         End Select
 
         DBConnection = New SQLiteConnection(DBConnectionString)
@@ -3645,7 +3645,7 @@ Done:
             Alternate = 1
         End If
 
-        Dim DBConnectionString As String = pubConnectionWithFolder & pubTrainMode & "Inventory.db3;busy_timeout=1000"
+        Dim DBConnectionString As String = pubConnectionWithFolder & pubTrainMode & "Inventory.db3" & pubConnectWithBusyTimeout
 
         If Alternate = 1 Then
             sqlQuery = "SELECT * FROM DrawersNet WHERE ComputerName =  @findit"
@@ -3714,7 +3714,7 @@ Done:
         'Record 329 = monthly cleared flag
 
 
-        Dim ConnectionString As String = pubConnectionWithFolder & pubTrainMode & "Inventory.db3;busy_timeout=1000"
+        Dim ConnectionString As String = pubConnectionWithFolder & pubTrainMode & "Inventory.db3" & pubConnectWithBusyTimeout
         Dim DBConnection As SQLiteConnection
         Dim DBCommand As SQLiteCommand
         Dim DBreader As SQLiteDataReader
@@ -3900,7 +3900,7 @@ Done:
         Dim DBConnectionString As String
         Dim DBCommand As New SQLiteCommand
         Dim DBConnection As New SQLiteConnection
-        DBConnectionString = pubConnectionWithFolder & pubTrainMode & "Inventory.db3;busy_timeout=1000"
+        DBConnectionString = pubConnectionWithFolder & pubTrainMode & "Inventory.db3" & pubConnectWithBusyTimeout
         sqlQuery = "SELECT * FROM Products WHERE ProductCode = @ProductCode"
         Try
             ' The command and connection created at declaration are replaced here. The objects
@@ -3938,7 +3938,7 @@ Done:
         Dim FaultInstance1 As Exception
         Dim sqlQuery As String = ""
 
-        Dim DBConnectionString As String = pubConnectionWithFolder & pubTrainMode & "Inventory.db3;busy_timeout=1000"
+        Dim DBConnectionString As String = pubConnectionWithFolder & pubTrainMode & "Inventory.db3" & pubConnectWithBusyTimeout
 
         sqlQuery = "SELECT ReceiptName, PassWord, PasswordLevel FROM Employee WHERE CashierID = @CashierID"
 
@@ -4062,7 +4062,7 @@ Done:
         Dim FaultInstance5 As Exception
         Dim holdLine0 As Decimal
 
-        Dim ConnectionString As String = pubConnectionWithFolder & pubTrainMode & "Inventory.db3;busy_timeout=1000"
+        Dim ConnectionString As String = pubConnectionWithFolder & pubTrainMode & "Inventory.db3" & pubConnectWithBusyTimeout
         DBConnection = New SQLiteConnection(ConnectionString)
         DBConnection.Open()
 
@@ -4212,7 +4212,7 @@ Done:
         Dim SQLtotlString As String ' command to execute
 
         Dim ConnectionString As String
-        ConnectionString = pubConnectionWithFolder & pubTrainMode & "Inventory.db3;busy_timeout=1000"
+        ConnectionString = pubConnectionWithFolder & pubTrainMode & "Inventory.db3" & pubConnectWithBusyTimeout
         SQLtotlString = "SELECT * FROM DrawersNet WHERE ComputerName = @ComputerName"
 
         DBConnection = New SQLiteConnection(ConnectionString)
@@ -4269,7 +4269,7 @@ Done:
 
         ' The busy_timeout setting makes SQLite wait up to 1000 ms for a lock held by another
         ' register before failing.
-        ConnStr = pubConnectionWithFolder & pubTrainMode & "Inventory.db3;busy_timeout=1000"
+        ConnStr = pubConnectionWithFolder & pubTrainMode & "Inventory.db3" & pubConnectWithBusyTimeout
 
         sql = "SELECT * FROM DrawersNet"    'When used with Register Express this line added to get all drawers
 
@@ -4383,7 +4383,7 @@ Done:
 
                 ' International is created in the Receipts database picked by pubTrainMode, the
                 ' same file GetInternational and PutInternational open.
-                ConnStr = pubConnectionWithFolder & pubTrainMode & "Receipts.db3;busy_timeout=1000"
+                ConnStr = pubConnectionWithFolder & pubTrainMode & "Receipts.db3" & pubConnectWithBusyTimeout
                 connection = New SQLiteConnection(ConnStr)
                 connection.Open()
 
@@ -4454,7 +4454,7 @@ Done:
         Dim ConnStr As String
         Dim WhichFunction As Integer
 
-        ConnStr = pubConnectionWithFolder & pubTrainMode & "Inventory.db3;busy_timeout=1000"
+        ConnStr = pubConnectionWithFolder & pubTrainMode & "Inventory.db3" & pubConnectWithBusyTimeout
         sql = "SELECT * FROM SalesTotals WHERE Record = 320 OR Record = 340 OR Record = 360"
 
         connect1 = New SQLiteConnection(ConnStr)
@@ -4960,7 +4960,7 @@ JumpOverZero30:
         Dim LineCount As Integer
 
         sql = "SELECT * FROM International WHERE Tnum = @Tnum"
-        ConnStr = pubConnectionWithFolder & pubTrainMode & "Receipts.db3;busy_timeout=1000"
+        ConnStr = pubConnectionWithFolder & pubTrainMode & "Receipts.db3" & pubConnectWithBusyTimeout
         connection = New SQLiteConnection(ConnStr)
         mycmd5 = New SQLiteCommand(sql, connection)
         mycmd5.Parameters.AddWithValue("@Tnum", pubInternationalTnum)
@@ -5007,7 +5007,7 @@ JumpOverZero30:
         HoldDateDTable = getLongDateSQLFormat(pubHoldDate)
         '****************
 
-        ConnStr = pubConnectionWithFolder & pubTrainMode & "Receipts.db3;busy_timeout=1000"
+        ConnStr = pubConnectionWithFolder & pubTrainMode & "Receipts.db3" & pubConnectWithBusyTimeout
         connection = New SQLiteConnection(ConnStr)
 
         sql = "INSERT INTO International(TNum,TDate,Line,PNum,Des1,Des2,CC,Unit,EmployID) VALUES (@Tnum,@TDate,@Line,@PNum,@Des1,@Des2,@CC,@Unit,@EmployID)"
