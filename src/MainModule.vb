@@ -3853,7 +3853,7 @@ Done:
         Else
             ' Without NetData.api the program cannot find its data, so after the message End
             ' terminates the application.
-            MessageBox.Show("Use the c:\RegitExpressV4R" & CByte(3).ToString & "\NetSet.exe utility program to identify the network path.", "Network Path to Data Not Found", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("Use the c:\RegitExpressV4R" & pubR2orR3.ToString & "\NetSet.exe utility program to identify the network path.", "Network Path to Data Not Found", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End
         End If
         POSPath = "\\" & RegisterNumber & "\POSData\"

@@ -165,7 +165,7 @@ Public Class zReceiptSetup
         ' does not survive saving.
         If bitCheck(128, 1) = True And Not System.IO.File.Exists(LocalPath & "\poslogo.bmp") Then
             sys(128) = bitOff(128, 1)
-            System.Windows.Forms.MessageBox.Show("POSLOGO.BMP file does not exist.  Logo = OFF", "Regit Express Plus", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            System.Windows.Forms.MessageBox.Show("POSLOGO.BMP file does not exist.  Logo = OFF", RegitTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
         ' sys(111) is the wording mode: 0 = English defaults, 1 = custom.
         If RadioButton11.Checked = True Then
