@@ -428,9 +428,7 @@ Partial Module MainModule
 ''' hyphens; the time of day is dropped.
 ''' </summary>
 Public Function getLongDateSQLFormat(ByVal data As DateTime) As String
-    Dim dateText As String = ""
-    dateText = "" & Format(data, "yyyy-MM-dd")
-    Return dateText
+    Return Format(data, "yyyy-MM-dd")
 End Function
 
 #End Region
@@ -463,8 +461,7 @@ End Function
     Public Function NulltoEmpty(ByVal anyString As Object) As String
 
         If IsDBNull(anyString) Then
-            Dim returnVal As String = ""
-            Return returnVal
+            Return ""
         End If
         Return Trim(anyString.ToString)
     End Function
@@ -476,8 +473,7 @@ End Function
     Public Function NulltoEmptyNoTrim(ByVal anyString As Object) As String
 
         If IsDBNull(anyString) Then
-            Dim returnVal As String = ""
-            Return returnVal
+            Return ""
         End If
         Return anyString.ToString
     End Function
@@ -489,12 +485,10 @@ End Function
     Public Function NullToDecimal(ByVal anyValue As Object) As Decimal
 
         If IsDBNull(anyValue) Then
-            Dim returnDecimal As Decimal = 0.0D
-            Return returnDecimal
+            Return 0.0D
         End If
 
-        Dim value As Decimal = Convert.ToDecimal(anyValue)
-        Return value
+        Return Convert.ToDecimal(anyValue)
 
     End Function
 
@@ -585,11 +579,9 @@ End Function
     ''' </summary>
     Public Function NullTobyte(ByVal anyValue As Object) As Byte
         If IsDBNull(anyValue) Then
-            Dim returnByte As Byte = 0
-            Return returnByte
+            Return 0
         End If
-        Dim value As Byte = Convert.ToByte(anyValue)
-        Return value
+        Return Convert.ToByte(anyValue)
     End Function
 
     ''' <summary>
@@ -766,8 +758,7 @@ End Function
         ' through, and a value above the Integer range, such as "99999999999", makes CInt throw
         ' OverflowException.
         If IsNumeric(s) Then
-            Dim Convint As Integer = CInt(s)
-            Return Convint
+            Return CInt(s)
         Else
             Return 0
         End If
@@ -1260,7 +1251,6 @@ RetryRead:
     ''' file gives a count of 4 and a string ending in an extra vbCrLf.
     ''' </summary>
     Public Function GetReceipt() As String
-        Dim total As String = ""
         Dim eachline As String
 
         Dim retstring As String = ""
@@ -1406,7 +1396,6 @@ RetryRead:
         Dim wrpwidth As Short
         Dim a As Short
         Dim filename As String = ""
-        Dim BCSpace As String = " "
 
 
         ' When sys(127) is 0 nothing is printed, though the default printer has already been
@@ -1540,8 +1529,7 @@ RetryRead:
             pr.FontName = "api3of9"
             pr.FontBold = False
             pr.FontSize = 30
-            Dim ttBCSpace As Integer = getBCSpace(PassBackFromFormString2)
-            pr.Print(TAB(ttBCSpace), "*" & PassBackFromFormString2 & "*")
+            pr.Print(TAB(getBCSpace(PassBackFromFormString2)), "*" & PassBackFromFormString2 & "*")
             pr.FontName = "Courier New"
             pr.FontSize = sizetmp
         End If
@@ -2683,24 +2671,23 @@ Done:
     ''' travels through RGBAnswer, not the return value.
     ''' </summary>
     Public Sub SetAllColors()
-        Dim something As Integer
-        something = RGBToColor(RegitColors(0))
+        RGBToColor(RegitColors(0))
         MainCR.Label9.ForeColor = Color.FromArgb(RGBAnswer(0), RGBAnswer(1), RGBAnswer(2), RGBAnswer(3))
         MainCR.Label10.ForeColor = Color.FromArgb(RGBAnswer(0), RGBAnswer(1), RGBAnswer(2), RGBAnswer(3))
         MainCR.Label12.ForeColor = Color.FromArgb(RGBAnswer(0), RGBAnswer(1), RGBAnswer(2), RGBAnswer(3))
-        something = RGBToColor(RegitColors(1))
+        RGBToColor(RegitColors(1))
         MainCR.TextBox1.BackColor = Color.FromArgb(RGBAnswer(0), RGBAnswer(1), RGBAnswer(2), RGBAnswer(3))
         MainCR.Panel3.BackColor = Color.FromArgb(RGBAnswer(0), RGBAnswer(1), RGBAnswer(2), RGBAnswer(3))
         MainCR.DataGridView1.RowsDefaultCellStyle.SelectionBackColor = Color.FromArgb(RGBAnswer(0), RGBAnswer(1), RGBAnswer(2), RGBAnswer(3))
-        something = RGBToColor(RegitColors(2))
+        RGBToColor(RegitColors(2))
         MainCR.Label5.ForeColor = Color.FromArgb(RGBAnswer(0), RGBAnswer(1), RGBAnswer(2), RGBAnswer(3))
         MainCR.Label6.ForeColor = Color.FromArgb(RGBAnswer(0), RGBAnswer(1), RGBAnswer(2), RGBAnswer(3))
         MainCR.Label7.ForeColor = Color.FromArgb(RGBAnswer(0), RGBAnswer(1), RGBAnswer(2), RGBAnswer(3))
         MainCR.Label8.ForeColor = Color.FromArgb(RGBAnswer(0), RGBAnswer(1), RGBAnswer(2), RGBAnswer(3))
         MainCR.DataGridView1.ForeColor = Color.FromArgb(RGBAnswer(0), RGBAnswer(1), RGBAnswer(2), RGBAnswer(3))
-        something = RGBToColor(RegitColors(4))
+        RGBToColor(RegitColors(4))
         MainCR.DataGridView1.ColumnHeadersDefaultCellStyle.ForeColor = Color.FromArgb(RGBAnswer(0), RGBAnswer(1), RGBAnswer(2), RGBAnswer(3))
-        something = RGBToColor(RegitColors(5))
+        RGBToColor(RegitColors(5))
         MainCR.DataGridView1.ColumnHeadersDefaultCellStyle.BackColor = Color.FromArgb(RGBAnswer(0), RGBAnswer(1), RGBAnswer(2), RGBAnswer(3))
         If sys(40) = 2 Then MainCR.AddButtons()
     End Sub
@@ -2758,7 +2745,6 @@ Done:
     Public Function ConvertToRGBString(ByVal Welcome As String) As String
         Dim position As Integer
         Dim Remark As String
-        Dim bracket As String = "["
         Try
             ' The prefix test is exact, including the space before the bracket and the case of
             ' every letter.
@@ -2777,11 +2763,9 @@ Done:
                 Dim r As Byte = myColor.R
                 Dim g As Byte = myColor.G
                 Dim B As Byte = myColor.B
-                Dim A As Byte = myColor.A
                 ' Alpha is written as 255 whatever the named colour's alpha is, which matches what
                 ' RGBToColor assumes.
-                Dim colours As String = "Color [A=255, R=" & r.ToString & ", G=" & g.ToString & ", B=" & B.ToString & "]"
-                Return colours
+                Return "Color [A=255, R=" & r.ToString & ", G=" & g.ToString & ", B=" & B.ToString & "]"
             End If
         Catch ex As Exception
             ' An empty or too-short input makes Left get a negative length and throw, so callers
@@ -2857,12 +2841,8 @@ Done:
         Dim linelength As Int64
         Dim temppowerseconds As Integer
         Dim Hold98 As String = ""
-        Dim NoGood6 As String = ""
-        Dim ShiftKey50 As Byte = 0
 
-        Dim SaveThreadStatus98 As Short
         Dim IsEnglish As Byte = 0
-        Dim holder As Decimal
         Dim folder As String
         ' Training and second-store modes keep separate transaction folders under the network
         ' path, so their files never mix with live sales.
@@ -2875,7 +2855,6 @@ Done:
         End If
         folder = pubStandardNetPathLess2Slashes & folder
         Try
-            SaveThreadStatus98 = pubVoidFlag
             ' When either decimal divider is not ".", the thread culture is switched to en-US for
             ' the file work. Numbers are then always written and read with ".". IsEnglish records
             ' the switch so that Finally restores pubCulturalInfo only when it was changed.
@@ -2991,8 +2970,7 @@ Done:
             PrintLine(F, CustCode)
             PrintLine(F, EmployID)
             PrintLine(F, pubTransDiscount)
-            holder = wptend(0) - pubChange
-            PrintLine(F, holder)
+            PrintLine(F, wptend(0) - pubChange)
             For filenumberx = 1 To 12
                 PrintLine(F, wptend(filenumberx))
             Next
@@ -3410,7 +3388,7 @@ Done:
         Dim DBConnection As SQLiteConnection
         Dim DBCommand As SQLiteCommand
         Dim FaultInstance1 As Exception
-        Dim sqlInsert As String, sqlQuery As String
+        Dim sqlQuery As String
         Dim vS As Integer
         vS = 10043
         sqlQuery = "UPDATE Variables Set IntegerVar = @IntegerVar WHERE Vsys = @Vsys"
@@ -3458,7 +3436,7 @@ Done:
         Dim DBCommand As SQLiteCommand
 
         Dim FaultInstance1 As Exception
-        Dim sqlInsert As String, sqlQuery As String
+        Dim sqlQuery As String
         Dim vS As Integer
         Dim BytVar As Byte
 
@@ -3994,7 +3972,6 @@ Done:
     ''' </summary>
     Sub Delay(ByVal dblSecs As Double)
         'dimension carefully to avoid intermediate conversions
-        Dim Tick0 As DateTime = DateAndTime.Now.AddSeconds(1.1574074074074073E-05)
         Dim TickEnd As DateTime = DateAndTime.Now.AddSeconds(1.1574074074074073E-05).AddSeconds(dblSecs)
         Do
             If Now > TickEnd Then Exit Do
@@ -4050,10 +4027,9 @@ Done:
         'changed 1.2.9 from using array to just use variables 
 
 
-        Dim SqlString As String, Holdchar As String, HoldtotlString As String
+        Dim Holdchar As String, HoldtotlString As String
         Dim DBCommand As SQLiteCommand
         Dim DBConnection As SQLiteConnection
-        Dim Trans As SQLiteTransaction
         Dim i As Integer
         Dim FaultInstance1 As Exception
         Dim FaultInstance2 As Exception

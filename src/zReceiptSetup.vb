@@ -19,7 +19,7 @@ Public Class zReceiptSetup
     ''' to fit 0..255. holdsys(5) keeps sys(111) while the first custom-wording switch borrows that
     ''' slot.
     ''' </summary>
-    Dim holdsys(5), holdInvoice(5) As Byte
+    Dim holdsys(5) As Byte
     ''' <summary>
     ''' Bound 15 gives sixteen entries. Load fills them in pubRcptWords index order so
     ''' DisableCustomText can loop over them.
