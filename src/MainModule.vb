@@ -1414,10 +1414,10 @@ RetryRead:
             pr.FontSize = 8.1
         ElseIf sys(116) = 2 Then
             pr.FontBold = True
-            pr.FontSize = CSng(pubAlternateFontSize)
+            pr.FontSize = pubAlternateFontSize
         ElseIf sys(116) = 3 Then
             pr.FontBold = True
-            pr.FontSize = CSng(pubAlternateFontSize)
+            pr.FontSize = pubAlternateFontSize
         End If
 
         ' The first four header lines are saved because a customer receipt overwrites them from
@@ -1536,7 +1536,7 @@ RetryRead:
 
         ' sys(105) sets the feed: sys(105) - 1 blank lines and a final dot, e.g. 4 gives three
         ' blanks and a dot; 0 gives nothing.
-        For i = 1 To (CInt(sys(105)) - 1)
+        For i = 1 To sys(105) - 1
             pr.Print(" ")
         Next i
 
