@@ -2837,10 +2837,10 @@ Done:
         '          but without the entire file permission through inorout 1  over writing everyone elses entries
         '          12= this is only to be user at the end of the sale with credit card info returned from the process--the transaction has
         '               been returned to the initial print state and prices can not be changed  (used primarily in restaurant)
-        Dim F, filenumberx As Integer
-        Dim linelength As Int64
-        Dim temppowerseconds As Integer
-        Dim Hold98 As String = ""
+        Dim F, i As Integer
+        Dim recordStart As Int64
+        Dim packedType As Integer
+        Dim fileName As String = ""
 
         Dim IsEnglish As Byte = 0
         Dim folder As String
@@ -2870,16 +2870,16 @@ Done:
                 ' the file named by pubBinaryPCName.
                 If inorout = 12 Then
                     folder = ""
-                    Hold98 = PassBackFromFormString
-                    linelength = 1
+                    fileName = PassBackFromFormString
+                    recordStart = 1
                 Else
-                    linelength = PubBinaryLocation
-                    Hold98 = "TranFile" & pubBinaryPCName & GetExtension(pubBinaryFileExtension)
+                    recordStart = PubBinaryLocation
+                    fileName = "TranFile" & pubBinaryPCName & GetExtension(pubBinaryFileExtension)
                 End If
                 F = FreeFile()
                 ' LockReadWrite keeps other tills out of the file while this record is read.
-                FileOpen(F, folder & Hold98, OpenMode.Input, OpenAccess.Default, OpenShare.LockReadWrite)
-                Seek(F, linelength)
+                FileOpen(F, folder & fileName, OpenMode.Input, OpenAccess.Default, OpenShare.LockReadWrite)
+                Seek(F, recordStart)
                 Input(F, LinesInTrans)
                 Input(F, pubReturnFlag)
                 Input(F, pubVoidFlag)
@@ -2897,45 +2897,45 @@ Done:
 
                 ' Tender 0 comes back already net of change, because the write branch stores
                 ' wptend(0) minus pubChange.
-                For filenumberx = 0 To 12
-                    Input(F, wptend(filenumberx))
+                For i = 0 To 12
+                    Input(F, wptend(i))
                 Next
 
-                For filenumberx = 1 To LinesInTrans
-                    wpProductNum(filenumberx) = LineInput(F)
-                    wpDes(filenumberx) = LineInput(F)
-                    wpDes2(filenumberx) = LineInput(F)
-                    Input(F, wpSTax(filenumberx))
-                    WPunit(filenumberx) = LineInput(F)
-                    Input(F, wpPrice(filenumberx))
-                    Input(F, wpPriceCode(filenumberx))
-                    Input(F, wpQuantity(filenumberx))
-                    Input(F, wpType(filenumberx))
-                    Input(F, wpDept(filenumberx))
-                    Input(F, wpOriginalPrice(filenumberx))
-                    Input(F, wpTransDiscount(filenumberx))
-                    Input(F, wpQTYDiscount(filenumberx))
-                    Input(F, wpPromoDiscount(filenumberx))
+                For i = 1 To LinesInTrans
+                    wpProductNum(i) = LineInput(F)
+                    wpDes(i) = LineInput(F)
+                    wpDes2(i) = LineInput(F)
+                    Input(F, wpSTax(i))
+                    wpunit(i) = LineInput(F)
+                    Input(F, wpPrice(i))
+                    Input(F, wpPriceCode(i))
+                    Input(F, wpQuantity(i))
+                    Input(F, wpType(i))
+                    Input(F, wpDept(i))
+                    Input(F, wpOriginalPrice(i))
+                    Input(F, wpTransDiscount(i))
+                    Input(F, wpQTYDiscount(i))
+                    Input(F, wpPromoDiscount(i))
                     ' The type field carries the commission code in its hundreds. A stored 105
                     ' gives commission 1 and type 5, and 230 gives commission 2 and type 30. This
                     ' only decodes correctly while wpType stays below 100.
-                    If wpType(filenumberx) >= 200 Then
-                        wpCommissionCode(filenumberx) = 2
-                        wpType(filenumberx) = wpType(filenumberx) - 200
-                    ElseIf wpType(filenumberx) >= 100 Then
-                        wpCommissionCode(filenumberx) = 1
-                        wpType(filenumberx) = wpType(filenumberx) - 100
+                    If wpType(i) >= 200 Then
+                        wpCommissionCode(i) = 2
+                        wpType(i) = wpType(i) - 200
+                    ElseIf wpType(i) >= 100 Then
+                        wpCommissionCode(i) = 1
+                        wpType(i) = wpType(i) - 100
                     Else
-                        wpCommissionCode(filenumberx) = 0
+                        wpCommissionCode(i) = 0
                     End If
                     ' The write branch always adds 25 to the tax field to signal that a
                     ' serial-number line follows. A stored 26 therefore means tax code 1, followed
                     ' by a serial line.
-                    If wpSTax(filenumberx) > 24 Then
-                        wpSTax(filenumberx) = wpSTax(filenumberx) - 25
-                        wpSerialNum(filenumberx) = LineInput(F)
+                    If wpSTax(i) > 24 Then
+                        wpSTax(i) = wpSTax(i) - 25
+                        wpSerialNum(i) = LineInput(F)
                     End If
-                Next filenumberx
+                Next i
                 FileClose(F)
                 ' Exit Sub still runs the Finally block, but it skips the PutInternational call at
                 ' the end, so reads only load the international data.
@@ -2943,20 +2943,20 @@ Done:
                 Exit Sub
             ElseIf inorout = 11 Then
                 folder = ""
-                Hold98 = PassBackFromFormString
-                For filenumberx = 1 To LinesInTrans
-                    wpSerialNum(filenumberx) = ""
+                fileName = PassBackFromFormString
+                For i = 1 To LinesInTrans
+                    wpSerialNum(i) = ""
                 Next
             Else
                 ' Modes 1 and 10, and any other value, append to this PC's own file at the current
                 ' extension number.
-                Hold98 = "TranFile" & pubPCName & GetExtension(pubBinaryFileExtension)
+                fileName = "TranFile" & pubPCName & GetExtension(pubBinaryFileExtension)
             End If
             F = FreeFile()
-            FileOpen(F, folder & Hold98, OpenMode.Append, OpenAccess.Default, OpenShare.LockReadWrite)
+            FileOpen(F, folder & fileName, OpenMode.Append, OpenAccess.Default, OpenShare.LockReadWrite)
             ' Record positions are 1-based, so LOF + 1 is where this record starts. For a 500-byte
             ' file the record begins at 501, which is the value a later mode 0 Seek expects.
-            linelength = LOF(F) + 1
+            recordStart = LOF(F) + 1
 
             PrintLine(F, LinesInTrans)
             PrintLine(F, pubReturnFlag)
@@ -2971,37 +2971,37 @@ Done:
             PrintLine(F, EmployID)
             PrintLine(F, pubTransDiscount)
             PrintLine(F, wptend(0) - pubChange)
-            For filenumberx = 1 To 12
-                PrintLine(F, wptend(filenumberx))
+            For i = 1 To 12
+                PrintLine(F, wptend(i))
             Next
 
-            For filenumberx = 1 To LinesInTrans
+            For i = 1 To LinesInTrans
                 ' Commission codes above 2 are reset to 0 before packing, so the hundreds decode
                 ' on reading gives back a valid code.
-                If wpCommissionCode(filenumberx) > 2 Then wpCommissionCode(filenumberx) = 0
-                temppowerseconds = wpCommissionCode(filenumberx) * 100 + wpType(filenumberx)
-                PrintLine(F, wpProductNum(filenumberx))
-                PrintLine(F, wpDes(filenumberx))
-                PrintLine(F, wpDes2(filenumberx))
-                PrintLine(F, wpSTax(filenumberx) + 25)
-                PrintLine(F, WPunit(filenumberx))
-                PrintLine(F, wpPrice(filenumberx))
-                PrintLine(F, wpPriceCode(filenumberx))
-                PrintLine(F, wpQuantity(filenumberx))
-                PrintLine(F, temppowerseconds)
-                PrintLine(F, wpDept(filenumberx))
-                PrintLine(F, wpOriginalPrice(filenumberx))
-                PrintLine(F, wpTransDiscount(filenumberx))
-                PrintLine(F, wpQTYDiscount(filenumberx))
-                PrintLine(F, wpPromoDiscount(filenumberx))
-                PrintLine(F, wpSerialNum(filenumberx))
-            Next filenumberx
+                If wpCommissionCode(i) > 2 Then wpCommissionCode(i) = 0
+                packedType = wpCommissionCode(i) * 100 + wpType(i)
+                PrintLine(F, wpProductNum(i))
+                PrintLine(F, wpDes(i))
+                PrintLine(F, wpDes2(i))
+                PrintLine(F, wpSTax(i) + 25)
+                PrintLine(F, wpunit(i))
+                PrintLine(F, wpPrice(i))
+                PrintLine(F, wpPriceCode(i))
+                PrintLine(F, wpQuantity(i))
+                PrintLine(F, packedType)
+                PrintLine(F, wpDept(i))
+                PrintLine(F, wpOriginalPrice(i))
+                PrintLine(F, wpTransDiscount(i))
+                PrintLine(F, wpQTYDiscount(i))
+                PrintLine(F, wpPromoDiscount(i))
+                PrintLine(F, wpSerialNum(i))
+            Next i
             FileClose(F)
 
             ' Once a record starts beyond 2,000,000 bytes, later records go to the next extension.
             ' The extension wraps from 999 to 0, and GetExtension pads it, so 7 becomes ".007".
             ' The new number is then passed to PutCRVariables(0).
-            If linelength > 2000000 Then
+            If recordStart > 2000000 Then
                 pubBinaryFileExtension = pubBinaryFileExtension + 1
                 If pubBinaryFileExtension > 998 Then pubBinaryFileExtension = 0
                 pubTellItJustChanged = 1
@@ -3009,7 +3009,7 @@ Done:
             End If
             ' Only mode 1 remembers where its record starts, so that a later mode 0 call can read
             ' that exact record back.
-            If inorout = 1 Then PubBinaryLocation = linelength
+            If inorout = 1 Then PubBinaryLocation = recordStart
 
         Catch ex As Exception
             ' Callers detect failure through PassBackFromFormByte = 1 and PubBinaryLocation = -2.
