@@ -2697,12 +2697,12 @@ Done:
     ''' digits until the terminator appears. "R=77," gives 7, then 7 (not a comma), then the comma,
     ''' so the result is 77. "B=219]" takes three digits without checking the fourth character.
     ''' </summary>
-    Public Function RGBToColor(ByVal InCome As String) As Integer
-        Dim abc As String = ""
-        Dim False2 As String = ""
-        Dim ThisLoop As Integer
-        Dim Letter1() As String = {"noA", "R=", "G=", "B="}
-        Dim Letter2() As String = {"none", ",", ",", "]"}
+    Public Function RGBToColor(ByVal colorText As String) As Integer
+        Dim digits As String = ""
+        Dim nextChar As String = ""
+        Dim markerAt As Integer
+        Dim markers() As String = {"noA", "R=", "G=", "B="}
+        Dim terminators() As String = {"none", ",", ",", "]"}
         RGBAnswer(0) = 255
         RGBAnswer(1) = 0
         RGBAnswer(2) = 0
@@ -2712,20 +2712,20 @@ Done:
         ' is read), or a non-digit. Components must end up 0 to 255, because Color.FromArgb
         ' rejects anything else.
         Try
-            For AA As Byte = 1 To 3
-                ThisLoop = InStr(InCome, Letter1(AA))
-                abc = Mid(InCome, ThisLoop + 2, 1)
-                False2 = Mid(InCome, ThisLoop + 3, 1)
-                If False2 = Letter2(AA) Then
-                    RGBAnswer(AA) = Convert.ToInt32(abc)
+            For component As Byte = 1 To 3
+                markerAt = InStr(colorText, markers(component))
+                digits = Mid(colorText, markerAt + 2, 1)
+                nextChar = Mid(colorText, markerAt + 3, 1)
+                If nextChar = terminators(component) Then
+                    RGBAnswer(component) = Convert.ToInt32(digits)
                 Else
-                    abc = abc & False2
-                    False2 = Mid(InCome, ThisLoop + 4, 1)
-                    If False2 = Letter2(AA) Then
-                        RGBAnswer(AA) = Convert.ToInt32(abc)
+                    digits = digits & nextChar
+                    nextChar = Mid(colorText, markerAt + 4, 1)
+                    If nextChar = terminators(component) Then
+                        RGBAnswer(component) = Convert.ToInt32(digits)
                     Else
-                        abc = abc & False2
-                        RGBAnswer(AA) = Convert.ToInt32(abc)
+                        digits = digits & nextChar
+                        RGBAnswer(component) = Convert.ToInt32(digits)
                     End If
                 End If
             Next
@@ -2742,24 +2742,24 @@ Done:
     ''' reads. Strings already in that form are returned unchanged. Otherwise the input is treated
     ''' as a named colour such as the text Color.ToString gives.
     ''' </summary>
-    Public Function ConvertToRGBString(ByVal Welcome As String) As String
+    Public Function ConvertToRGBString(ByVal colorText As String) As String
         Dim position As Integer
-        Dim Remark As String
+        Dim colorName As String
         Try
             ' The prefix test is exact, including the space before the bracket and the case of
             ' every letter.
-            If Left(Welcome, 9) = "Color [A=" Then
-                Return Welcome
+            If Left(colorText, 9) = "Color [A=" Then
+                Return colorText
             Else
-                Welcome = Trim(Welcome)
-                position = InStr(Welcome, "[")
+                colorText = Trim(colorText)
+                position = InStr(colorText, "[")
                 ' Takes the text between the first "[" and the last character. For "Color [Red]",
                 ' the position is 7, Mid returns "Red]" and Left drops the bracket, leaving "Red".
                 ' FromName then yields R=255, G=0, B=0. An unknown name makes FromName return zero
                 ' components, giving R=0, G=0, B=0.
-                Remark = Mid(Welcome, position + 1, Welcome.Length - position)
-                Remark = Left(Remark, Remark.Length - 1)
-                Dim myColor As System.Drawing.Color = Color.FromName(Remark)
+                colorName = Mid(colorText, position + 1, colorText.Length - position)
+                colorName = Left(colorName, colorName.Length - 1)
+                Dim myColor As System.Drawing.Color = Color.FromName(colorName)
                 Dim r As Byte = myColor.R
                 Dim g As Byte = myColor.G
                 Dim B As Byte = myColor.B
