@@ -980,180 +980,180 @@ RetryRead:
         End Try
 
 
-        Dim wrg As Integer = 0
+        Dim locVSys As Integer = 0
         Try
             While reader.Read
-                wrg = NulltoInteger(reader("Vsys"))
+                locVSys = NulltoInteger(reader("Vsys"))
 
-                If wrg >= 10001 And wrg <= 10006 Then
+                If locVSys >= 10001 And locVSys <= 10006 Then
                     ' Vsys 10001 to 10006 map to indexes 7 to 12, e.g. 10003 lands in wpwptend(9),
                     ' so the array must reach index 12.
-                    wpwptend(wrg - 9994) = NulltoEmpty(reader("StringVar"))
+                    wpwptend(locVSys - 9994) = NulltoEmpty(reader("StringVar"))
 
-                ElseIf wrg = 10007 Then
+                ElseIf locVSys = 10007 Then
                     pubTNumInteger = NulltoInteger(reader("IntegerVar"))
                     ' GetNextTransNumber later steps up or down from this loaded value.
                     TNumString = pubTNumInteger.ToString
-                ElseIf wrg = 10250 Then
+                ElseIf locVSys = 10250 Then
                     ' Leading and trailing spaces are kept, but text made only of whitespace is
                     ' collapsed to an empty string.
                     pubScrollingText = NulltoEmptyNoTrim(reader("StringVar"))
                     If Trim(pubScrollingText) = "" Then
                         pubScrollingText = ""
                     End If
-                ElseIf wrg = 10251 Then
+                ElseIf locVSys = 10251 Then
                     pubScrollSpeed = NulltoInteger(reader("IntegerVar"))
 
-                ElseIf wrg >= 10010 And wrg <= 10015 Then
+                ElseIf locVSys >= 10010 And locVSys <= 10015 Then
                     ' Vsys 10010 to 10015 fill wpinvoice(0) to (5); RePrint prints indexes 0 to 3
                     ' as header lines.
-                    wpinvoice(wrg - 10010) = reader("StringVar")
-                ElseIf wrg = 10252 Then
+                    wpinvoice(locVSys - 10010) = reader("StringVar")
+                ElseIf locVSys = 10252 Then
                     pubAlternateFontSize = NullToDecimal(reader("DecimalVar"))
-                ElseIf wrg >= 10253 And wrg <= 10258 Then
+                ElseIf locVSys >= 10253 And locVSys <= 10258 Then
                     ' 10253 to 10258 fill RegitColors(0) to (5); index 0 is tested after the loop
                     ' to decide whether defaults are needed.
-                    RegitColors(wrg - 10253) = NulltoEmpty(reader("StringVar"))
-                ElseIf wrg >= 10263 And wrg <= 10264 Then
+                    RegitColors(locVSys - 10253) = NulltoEmpty(reader("StringVar"))
+                ElseIf locVSys >= 10263 And locVSys <= 10264 Then
                     ' 10263 and 10264 fill TouchColors(0) and (1).
-                    TouchColors(wrg - 10263) = NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10261 Then
+                    TouchColors(locVSys - 10263) = NulltoEmpty(reader("StringVar"))
+                ElseIf locVSys = 10261 Then
                     pubBinaryFileExtension = NulltoInteger(reader("IntegerVar"))
 
-                ElseIf wrg = 10259 Then
+                ElseIf locVSys = 10259 Then
                     pubshow1 = NulltoEmptyNoTrim(reader("StringVar"))
-                ElseIf wrg = 10260 Then
+                ElseIf locVSys = 10260 Then
                     pubshow2 = NulltoEmptyNoTrim(reader("StringVar"))
 
-                ElseIf wrg = 10026 Then
+                ElseIf locVSys = 10026 Then
                     pubTax1Long = NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10027 Then
+                ElseIf locVSys = 10027 Then
                     pubTax2Long = NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10028 Then
+                ElseIf locVSys = 10028 Then
                     pubTax3Long = NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10029 Then
+                ElseIf locVSys = 10029 Then
                     pubTax1OnOff = NulltoInteger(reader("IntegerVar"))
-                ElseIf wrg = 10030 Then
+                ElseIf locVSys = 10030 Then
                     pubTax2OnOff = NulltoInteger(reader("IntegerVar"))
-                ElseIf wrg = 10031 Then
+                ElseIf locVSys = 10031 Then
                     pubTax3OnOff = NulltoInteger(reader("IntegerVar"))
-                ElseIf wrg = 10032 Then
+                ElseIf locVSys = 10032 Then
                     pubTax1Round = NulltoInteger(reader("IntegerVar"))
-                ElseIf wrg = 10033 Then
+                ElseIf locVSys = 10033 Then
                     pubTax2Round = NulltoInteger(reader("IntegerVar"))
-                ElseIf wrg = 10034 Then
+                ElseIf locVSys = 10034 Then
                     pubTax3Round = NulltoInteger(reader("IntegerVar"))
-                ElseIf wrg = 10035 Then
+                ElseIf locVSys = 10035 Then
                     pubMinimumTax1 = NullToDecimal(reader("DecimalVar"))
-                ElseIf wrg = 10036 Then
+                ElseIf locVSys = 10036 Then
                     pubMinimumTax2 = NullToDecimal(reader("DecimalVar"))
-                ElseIf wrg = 10037 Then
+                ElseIf locVSys = 10037 Then
                     pubMinimumTax3 = NullToDecimal(reader("DecimalVar"))
-                ElseIf wrg = 10038 Then
+                ElseIf locVSys = 10038 Then
                     pubTax1Rate = NullToDecimal(reader("DecimalVar"))
-                ElseIf wrg = 10039 Then
+                ElseIf locVSys = 10039 Then
                     pubTax2Rate = NullToDecimal(reader("DecimalVar"))
-                ElseIf wrg = 10040 Then
+                ElseIf locVSys = 10040 Then
                     pubTax3Rate = NullToDecimal(reader("DecimalVar"))
-                ElseIf wrg = 10041 Then
+                ElseIf locVSys = 10041 Then
                     pubTax2Apply = NulltoInteger(reader("IntegerVar"))
-                ElseIf wrg = 10042 Then
+                ElseIf locVSys = 10042 Then
                     pubTax3Apply = NulltoInteger(reader("IntegerVar"))
 
 
-                ElseIf wrg = 10043 Then
+                ElseIf locVSys = 10043 Then
                     pubDMSRsequence = NulltoInteger(reader("IntegerVar"))
-                ElseIf wrg = 10044 Then
+                ElseIf locVSys = 10044 Then
                     pubRegistrationNo = NulltoEmpty(reader("StringVar"))
                     ' Both fields come from the same row: the text from StringVar and the count
                     ' from ByteVar.
                     pubTimesAccessed = NullTobyte(reader("ByteVar"))
 
 
-                ElseIf wrg = 10045 Then
+                ElseIf locVSys = 10045 Then
                     pubMWSiteID = NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10046 Then
+                ElseIf locVSys = 10046 Then
                     pubMWCertName = NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10047 Then
+                ElseIf locVSys = 10047 Then
                     pubMWKey = NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10048 Then
+                ElseIf locVSys = 10048 Then
                     pubMWStoreName = NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10049 Then
+                ElseIf locVSys = 10049 Then
                     ' Stored with the prefix already attached, e.g. a StringVar of 50 yields "Max
                     ' Database Size=50".
                     pubMaxSizeProducts = "Max Database Size=" & NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10050 Then
+                ElseIf locVSys = 10050 Then
                     pubMaxSizeHistory = "Max Database Size=" & NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10051 Then
+                ElseIf locVSys = 10051 Then
                     pubMaxSizeReceipts = "Max Database Size=" & NulltoEmpty(reader("StringVar"))
 
 
-                ElseIf wrg >= 10052 And wrg <= 10061 Then
+                ElseIf locVSys >= 10052 And locVSys <= 10061 Then
                     ' 10052 to 10061 fill indexes 0 to 9, so ten elements are needed.
-                    pubStatementDefaults(wrg - 10052) = NulltoEmpty(reader("StringVar"))
+                    pubStatementDefaults(locVSys - 10052) = NulltoEmpty(reader("StringVar"))
 
-                ElseIf wrg = 10062 Then
+                ElseIf locVSys = 10062 Then
                     pubBackup2 = NulltoEmpty(reader("StringVar"))
 
-                ElseIf wrg >= 10063 And wrg <= 10078 And sys(111) = 1 Then
+                ElseIf locVSys >= 10063 And locVSys <= 10078 And sys(111) = 1 Then
 
                     ' Taken only when sys(111) is 1; otherwise the row matches no branch and is
                     ' skipped. 10063 to 10078 fill indexes 0 to 15.
-                    pubRcptWords(wrg - 10063) = NulltoEmpty(reader("StringVar"))
+                    pubRcptWords(locVSys - 10063) = NulltoEmpty(reader("StringVar"))
 
-                ElseIf wrg = 10079 Then
+                ElseIf locVSys = 10079 Then
                     pubSavedTransNum = NulltoInteger(reader("IntegerVar"))
-                ElseIf wrg >= 10080 And wrg <= 10087 And sys(33) = 1 Then
+                ElseIf locVSys >= 10080 And locVSys <= 10087 And sys(33) = 1 Then
                     ' Same rule with sys(33); 10080 to 10087 fill indexes 0 to 7.
-                    pubMonitorWords(wrg - 10080) = NulltoEmpty(reader("StringVar"))
+                    pubMonitorWords(locVSys - 10080) = NulltoEmpty(reader("StringVar"))
 
-                ElseIf wrg = 10089 Then
+                ElseIf locVSys = 10089 Then
                     pubSMTP = NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10090 Then
+                ElseIf locVSys = 10090 Then
                     pubAuthenticationName = NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10091 Then
+                ElseIf locVSys = 10091 Then
                     pubAuthenticationPassword = NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10092 Then
+                ElseIf locVSys = 10092 Then
                     pubFromEmailAddress = NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10093 Then
+                ElseIf locVSys = 10093 Then
                     pubEmailSubject = NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10094 Then
+                ElseIf locVSys = 10094 Then
                     pubMessageOut = NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10095 Then
+                ElseIf locVSys = 10095 Then
                     pubToEmailAddress = NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10099 Then
+                ElseIf locVSys = 10099 Then
                     ' Denominations come from two Vsys groups, 10099 to 10101 and 10500 to 10502,
                     ' into the same three slots; the query has no ORDER BY, so whichever row the
                     ' reader returns later decides the value.
                     pubDenominations(0) = NullToDecimal(reader("DecimalVar"))
-                ElseIf wrg = 10100 Then
+                ElseIf locVSys = 10100 Then
                     pubDenominations(1) = NullToDecimal(reader("DecimalVar"))
-                ElseIf wrg = 10101 Then
+                ElseIf locVSys = 10101 Then
                     pubDenominations(2) = NullToDecimal(reader("DecimalVar"))
-                ElseIf wrg = 10262 Then
+                ElseIf locVSys = 10262 Then
                     PubLocalMMImage = NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10297 Then
+                ElseIf locVSys = 10297 Then
                     pubReceiptPrinter = NulltoEmpty(reader("StringVar"))
                     ' The trimmed name is what RePrint passes to SetDefaultSystemPrinter.
                     pubReceiptPrinter = Trim(pubReceiptPrinter)
-                ElseIf wrg = 10298 Then
+                ElseIf locVSys = 10298 Then
                     pubReportPrinter = NulltoEmpty(reader("StringVar"))
                     pubReportPrinter = Trim(pubReportPrinter)
 
-                ElseIf wrg = 10500 Then
+                ElseIf locVSys = 10500 Then
                     pubDenominations(0) = NullToDecimal(reader("DecimalVar"))
-                ElseIf wrg = 10501 Then
+                ElseIf locVSys = 10501 Then
                     pubDenominations(1) = NullToDecimal(reader("DecimalVar"))
-                ElseIf wrg = 10502 Then
+                ElseIf locVSys = 10502 Then
                     pubDenominations(2) = NullToDecimal(reader("DecimalVar"))
-                ElseIf wrg = 10503 Then
+                ElseIf locVSys = 10503 Then
                     ' 10503 to 10506 fill pubOrderWords(0) to (3).
                     pubOrderWords(0) = NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10504 Then
+                ElseIf locVSys = 10504 Then
                     pubOrderWords(1) = NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10505 Then
+                ElseIf locVSys = 10505 Then
                     pubOrderWords(2) = NulltoEmpty(reader("StringVar"))
-                ElseIf wrg = 10506 Then
+                ElseIf locVSys = 10506 Then
                     pubOrderWords(3) = NulltoEmpty(reader("StringVar"))
                 End If
             End While
@@ -1288,12 +1288,12 @@ RetryRead:
     Public Function GetReceiptFromDB(ByVal ReceiptNumber As Integer, ByVal What As Byte) As String
         Dim dbcmd As SQLiteCommand
         Dim dbconx As SQLiteConnection
-        Dim ReceiptString As String = ""
+        Dim selectSQL As String = ""
         Dim databasename As String
         Dim reader As SQLiteDataReader
         Dim i As Integer
-        Dim z(9) As String
-        Dim zz As Integer = 0
+        Dim pieces(9) As String
+        Dim lastPiece As Integer = 0
 
 
         ' Set on every call, whatever What is.
@@ -1303,14 +1303,14 @@ RetryRead:
         '1=Get Extension
         '2=TransDate
         If What = 1 Then
-            ReceiptString = "SELECT PastTFileExtension, PastTransLocation,PastPCName FROM SavedTransInfo WHERE TransNumber = @TransNumber"
+            selectSQL = "SELECT PastTFileExtension, PastTransLocation,PastPCName FROM SavedTransInfo WHERE TransNumber = @TransNumber"
         Else
-            ReceiptString = "SELECT * FROM ReceiptCopys WHERE TransNumber = @TransNumber"
+            selectSQL = "SELECT * FROM ReceiptCopys WHERE TransNumber = @TransNumber"
         End If
         databasename = pubConnectionWithFolder & pubTrainMode & "Receipts.db3" & pubConnectWithBusyTimeout
 
         dbconx = New SQLiteConnection(databasename)
-        dbcmd = New SQLiteCommand(ReceiptString, dbconx)
+        dbcmd = New SQLiteCommand(selectSQL, dbconx)
         If What = 1 Then
             ' SavedTransInfo is matched with the number as text, ReceiptCopys with the integer
             ' itself.
@@ -1333,24 +1333,24 @@ RetryRead:
             ElseIf What = 0 Then
                 ' Reset so that missing pieces contribute nothing to the join.
                 For i = 0 To 9
-                    z(i) = ""
+                    pieces(i) = ""
                 Next
                 While reader.Read
                     ' Each row is one piece placed by its Sequence value; a Sequence above 9 is
-                    ' outside z and ends in the Catch.
+                    ' outside pieces and ends in the Catch.
                     i = reader("Sequence")
-                    z(i) = reader("ReceiptInfo")
+                    pieces(i) = reader("ReceiptInfo")
 
 
-                    If i > zz Then zz = i
+                    If i > lastPiece Then lastPiece = i
                 End While
-                ' Pieces 1 up to the highest Sequence seen are appended to z(0) in order, e.g.
-                ' rows with Sequence 2 "B" and 1 "A" give zz = 2 and "AB". With no rows zz stays 0
-                ' and the result is empty.
-                For i = 1 To zz
-                    z(0) = z(0) & z(i)
+                ' Pieces 1 up to the highest Sequence seen are appended to pieces(0) in order, e.g.
+                ' rows with Sequence 2 "B" and 1 "A" give lastPiece = 2 and "AB". With no rows
+                ' lastPiece stays 0 and the result is empty.
+                For i = 1 To lastPiece
+                    pieces(0) = pieces(0) & pieces(i)
                 Next i
-                Return z(0)
+                Return pieces(0)
             ElseIf What = 2 Then
                 reader.Read()
                 ' Uses the first ReceiptCopys row for this number; no row leads to the Catch and a
@@ -1661,13 +1661,12 @@ CleanUp:
                 End If
                 ls.Print(line)
             Else
-                ' Despite its name, this holds printed text: code "A12", description "Widget" and
-                ' quantity 3 give "A12-Widget-3".
-                Dim SQLStatement = wpProductNum(X) & "-" & wpDes(X) & "-" & wpQuantity(X)
+                ' Code "A12", description "Widget" and quantity 3 give "A12-Widget-3".
+                Dim itemLine = wpProductNum(X) & "-" & wpDes(X) & "-" & wpQuantity(X)
                 ' A line over the limit puts the code on its own line, and the remainder is not
                 ' cut.
-                If Len(SQLStatement) > PrintLen Then SQLStatement = wpProductNum(X) & vbCr & wpDes(X) & "-" & wpQuantity(X)
-                ls.Print(SQLStatement)
+                If Len(itemLine) > PrintLen Then itemLine = wpProductNum(X) & vbCr & wpDes(X) & "-" & wpQuantity(X)
+                ls.Print(itemLine)
                 If Not prodLocation = "" Then
                     prodLocation = "Locate: " & prodLocation
                     ls.Print(prodLocation)
@@ -1695,7 +1694,7 @@ Done:
     Public Function GetLocation(ByVal ProdCode As String) As String
         Dim r As SQLiteCommand, Conn As SQLiteConnection
         Dim connString As String
-        Dim ProductCode As String = ""
+        Dim location As String = ""
         Dim DRead As SQLiteDataReader
         Dim SQLStatement As String
 
@@ -1716,11 +1715,11 @@ Done:
             DRead.Read()
 
 
-            ProductCode = NulltoEmpty(DRead("Location"))
-            ProductCode = Trim(ProductCode)
+            location = NulltoEmpty(DRead("Location"))
+            location = Trim(location)
 
 
-            Return ProductCode
+            Return location
 
 
         Finally
@@ -3036,19 +3035,19 @@ Done:
     ''' </summary>
     Public Function GetExtension(ByRef ExtNumber As Int32) As String
         'converts an decimal number to a string of the same number with leading zeroes
-        Dim things As String
+        Dim extension As String
 
-        things = Trim(ExtNumber.ToString)
-        If Len(things) = 1 Then
-            things = ".00" & things
-        ElseIf Len(things) = 2 Then
-            things = ".0" & things
-        ElseIf Len(things) = 3 Then
-            things = "." & things
+        extension = Trim(ExtNumber.ToString)
+        If Len(extension) = 1 Then
+            extension = ".00" & extension
+        ElseIf Len(extension) = 2 Then
+            extension = ".0" & extension
+        ElseIf Len(extension) = 3 Then
+            extension = "." & extension
         Else
-            things = ".999"
+            extension = ".999"
         End If
-        GetExtension = things
+        GetExtension = extension
     End Function
     ''' <summary>
     ''' Updates the Drawers table, where rows are keyed by the tender index as text, "0" to "12".
@@ -3071,7 +3070,7 @@ Done:
             ' on both the normal path and the error path.
             HoldTend = wptend(0)
             wptend(0) = wptend(0) - pubChange
-            For HistoryCounter As Integer = 0 To 12
+            For tenderIndex As Integer = 0 To 12
                 If pubReturnFlag = 0 And pubVoidFlag = 0 Then
                     SQLString = "UPDATE Drawers SET Balance = Balance + @Amount WHERE Reference = @Reference"
                 Else
@@ -3079,11 +3078,11 @@ Done:
                 End If
                 ' Zero tenders are skipped in add mode, because updating them would not change the
                 ' balance.
-                If Not wptend(HistoryCounter) = 0 Then
+                If Not wptend(tenderIndex) = 0 Then
                     Try
                         dbCats = New SQLiteCommand(SQLString, dbCon)
-                        dbCats.Parameters.AddWithValue("@Amount", wptend(HistoryCounter))
-                        dbCats.Parameters.AddWithValue("@Reference", CStr(HistoryCounter))
+                        dbCats.Parameters.AddWithValue("@Amount", wptend(tenderIndex))
+                        dbCats.Parameters.AddWithValue("@Reference", CStr(tenderIndex))
                         dbCats.ExecuteNonQuery()
                         dbCats.Dispose()
                     Catch ex As Exception
@@ -3098,12 +3097,12 @@ Done:
             Next
             wptend(0) = HoldTend
         Else
-            For HistoryCounter As Integer = 0 To 12
+            For tenderIndex As Integer = 0 To 12
                 SQLString = "UPDATE Drawers SET Balance = @Amount WHERE Reference = @Reference"
                 Try
                     dbCats = New SQLiteCommand(SQLString, dbCon)
-                    dbCats.Parameters.AddWithValue("@Amount", wptend(HistoryCounter))
-                    dbCats.Parameters.AddWithValue("@Reference", CStr(HistoryCounter))
+                    dbCats.Parameters.AddWithValue("@Amount", wptend(tenderIndex))
+                    dbCats.Parameters.AddWithValue("@Reference", CStr(tenderIndex))
                     dbCats.ExecuteNonQuery()
                     dbCats.Dispose()
                 Catch ex As Exception
@@ -4027,7 +4026,7 @@ Done:
         'changed 1.2.9 from using array to just use variables 
 
 
-        Dim Holdchar As String, HoldtotlString As String
+        Dim column As String, HoldtotlString As String
         Dim DBCommand As SQLiteCommand
         Dim DBConnection As SQLiteConnection
         Dim i As Integer
@@ -4050,17 +4049,17 @@ Done:
             wptend(0) -= pubChange
 
             For i = 0 To 12
-                Holdchar = i.ToString
+                column = i.ToString
                 ' Column names come only from the loop index, Line0 to Line12, so joining them
                 ' into the SQL is limited to those 13 names. The amounts and computer name are
                 ' bound as parameters.
-                Holdchar = "Line" & Trim(Holdchar)
+                column = "Line" & Trim(column)
                 ' A return or a void reverses the sale, so each non-zero tender amount is
                 ' subtracted from the drawer instead of added.
                 If pubReturnFlag = 0 And pubVoidFlag = 0 Then
-                    HoldtotlString = "UPDATE DrawersNet SET " & Holdchar & " = " & Holdchar & " + @HoldString" & " WHERE ComputerName = @ComputerName"
+                    HoldtotlString = "UPDATE DrawersNet SET " & column & " = " & column & " + @HoldString" & " WHERE ComputerName = @ComputerName"
                 Else
-                    HoldtotlString = "UPDATE DrawersNet SET " & Holdchar & " = " & Holdchar & " - @HoldString" & " WHERE ComputerName = @ComputerName"
+                    HoldtotlString = "UPDATE DrawersNet SET " & column & " = " & column & " - @HoldString" & " WHERE ComputerName = @ComputerName"
                 End If
                 ' Zero amounts are skipped, so only tenders used in this sale cause a database
                 ' write.
@@ -4091,9 +4090,9 @@ Done:
             ' Mode 1 overwrites all 13 lines with the array values, zeros included, rather than
             ' adding to them.
             For i = 0 To 12
-                Holdchar = i.ToString
-                Holdchar = "Line" & Trim(Holdchar)
-                HoldtotlString = "UPDATE DrawersNet SET " & Holdchar & " =  @HoldString" & " WHERE ComputerName = @ComputerName"
+                column = i.ToString
+                column = "Line" & Trim(column)
+                HoldtotlString = "UPDATE DrawersNet SET " & column & " =  @HoldString" & " WHERE ComputerName = @ComputerName"
                 Try
                     DBCommand = New SQLiteCommand(HoldtotlString, DBConnection)
                     DBCommand.Parameters.AddWithValue("@HoldString", wptend(i))
@@ -4184,7 +4183,7 @@ Done:
         Dim DBCommand As SQLiteCommand
         Dim DBreader As SQLiteDataReader
 
-        Dim SqlString As String ' contains the line number in fieldname in table
+        Dim column As String ' contains the line number in fieldname in table
         Dim SQLtotlString As String ' command to execute
 
         Dim ConnectionString As String
@@ -4203,9 +4202,9 @@ Done:
             ' though the catch exits the sub.
             DBreader.Read() 'this tests for an empty table.
             For i3 As Integer = 0 To 12
-                SqlString = i3.ToString
-                SqlString = "Line" & Trim(SqlString)
-                wptend(i3) = NullToDecimal(DBreader(SqlString))
+                column = i3.ToString
+                column = "Line" & Trim(column)
+                wptend(i3) = NullToDecimal(DBreader(column))
             Next
         Catch FaultInstance1 As Exception
             MessageBox.Show(FaultInstance1.Message & vbCrLf & vbCrLf & "At:  RETwo-63 ", ErrTitle)

@@ -137,9 +137,9 @@ Module ModuleEmail
     End Sub
 
     Public Sub PutImage(ByVal whichtype As Byte)
-        Dim pubRandomLength As Integer = 5
+        Dim randomLength As Integer = 5
         ' A fresh suffix per call gives each receipt image its own file in TempData.
-        pubRandomstr = GenerateRandomString(pubRandomLength)
+        pubRandomstr = GenerateRandomString(randomLength)
         Dim rcpt As String
         If whichtype = 0 Then
             ' Type 0 builds the text with GetReceipt, while type 1 takes text already left in
