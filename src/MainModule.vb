@@ -771,11 +771,11 @@ End Function
     ''' are raised to 1, so text wider than the field starts at the first column.
     ''' </summary>
     Public Function Midway(thestring As String, y As Decimal) As Integer
-        Dim zstring As Decimal = Len(thestring) / 2
-        If Convert.ToInt32(y / 2 - zstring + 1) < 1 Then
+        Dim halfLength As Decimal = Len(thestring) / 2
+        If Convert.ToInt32(y / 2 - halfLength + 1) < 1 Then
             Return 1
         Else
-            Return Convert.ToInt32((y / 2 - zstring + 1))
+            Return Convert.ToInt32((y / 2 - halfLength + 1))
         End If
     End Function
 
@@ -1262,11 +1262,10 @@ RetryRead:
         Dim sr As StreamReader = New StreamReader(GetLocalPlusFolderandSlash() & "temprcpt.api") 'Pass the file path and the file name to the StreamReader constructor
         Try
             retstring = ""
-            Dim sc As String = vbCrLf
 
             While eachline IsNot Nothing
                 eachline = sr.ReadLine()
-                retstring = retstring & eachline & sc
+                retstring = retstring & eachline & vbCrLf
                 ctr = ctr + 1
             End While
         Catch e As Exception
@@ -1473,13 +1472,13 @@ RetryRead:
         ' Skipped for slips (rtype 2) and printed only when bitCheck(128, 1) is True.
         If bitCheck(128, 1) = True And rtype <> 2 Then
 
-            Dim preFILE1 As String = System.IO.Path.Combine(LocalPath, "poslogo.bmp")
-            Dim FILE1 As System.Drawing.Bitmap = New System.Drawing.Bitmap(preFILE1)
+            Dim logoPath As String = System.IO.Path.Combine(LocalPath, "poslogo.bmp")
+            Dim logo As System.Drawing.Bitmap = New System.Drawing.Bitmap(logoPath)
             ' With ScaleMode 3 the Printer measures in pixels, so the left offset is 4 pixels per
             ' unit of sys(130), e.g. 10 gives 40; sys(129) blank lines follow the image.
-            Dim logowidth As Integer = 4 * sys(130)
+            Dim logoLeft As Integer = 4 * sys(130)
             pr.ScaleMode = 3
-            pr.PaintPicture(FILE1, logowidth, 0, , , , , , )
+            pr.PaintPicture(logo, logoLeft, 0, , , , , , )
             For a = 1 To sys(129)
                 pr.Print(" ")
             Next a
@@ -3286,7 +3285,7 @@ Done:
         Dim Trans As SQLiteTransaction
         Dim DBConnection As SQLiteConnection
         Dim DBCommand As SQLiteCommand
-        Dim FaultInstance1 As Exception
+        Dim ex1 As Exception
         Dim sqlQuery As String
 
         'in the Pos path
@@ -3317,8 +3316,8 @@ Done:
             ' and rolls back, and Finally closes the connection on both paths.
             Trans.Commit()
 
-        Catch FaultInstance1
-            MessageBox.Show(FaultInstance1.Message & vbLf & " (PutClearProducts)", RegitTitle)
+        Catch ex1
+            MessageBox.Show(ex1.Message & vbLf & " (PutClearProducts)", RegitTitle)
             Trans.Rollback()
         Finally
             DBConnection.Close()
@@ -3339,7 +3338,7 @@ Done:
         Dim Trans As SQLiteTransaction
         Dim DBConnection As SQLiteConnection
         Dim DBCommand As SQLiteCommand
-        Dim FaultInstance1 As Exception
+        Dim ex1 As Exception
         Dim sqlQuery As String
 
         Dim ConnectionString As String = pubConnectionWithFolder & pubTrainMode & "Inventory.db3" & pubConnectWithBusyTimeout
@@ -3365,8 +3364,8 @@ Done:
             DBCommand.ExecuteNonQuery()
             DBCommand.Dispose()
             Trans.Commit()
-        Catch FaultInstance1
-            MessageBox.Show(FaultInstance1.Message & vbLf & " (PutClearCustomers)", RegitTitle)
+        Catch ex1
+            MessageBox.Show(ex1.Message & vbLf & " (PutClearCustomers)", RegitTitle)
 
             Trans.Rollback()
         Finally
@@ -3386,7 +3385,7 @@ Done:
         Dim Trans As SQLiteTransaction
         Dim DBConnection As SQLiteConnection
         Dim DBCommand As SQLiteCommand
-        Dim FaultInstance1 As Exception
+        Dim ex1 As Exception
         Dim sqlQuery As String
         Dim vS As Integer
         vS = 10043
@@ -3411,8 +3410,8 @@ Done:
             DBCommand.ExecuteNonQuery()
             DBCommand.Dispose()
             Trans.Commit()
-        Catch FaultInstance1
-            MessageBox.Show(FaultInstance1.Message & vbCrLf & vbCrLf & "At:  RETwo-54 ", ErrTitle)
+        Catch ex1
+            MessageBox.Show(ex1.Message & vbCrLf & vbCrLf & "At:  RETwo-54 ", ErrTitle)
             Trans.Rollback()
         Finally
             DBConnection.Close()
@@ -3434,7 +3433,7 @@ Done:
         Dim DBConnection As SQLiteConnection
         Dim DBCommand As SQLiteCommand
 
-        Dim FaultInstance1 As Exception
+        Dim ex1 As Exception
         Dim sqlQuery As String
         Dim vS As Integer
         Dim BytVar As Byte
@@ -3500,8 +3499,8 @@ Done:
             ' If RPOS.db3 cannot be opened, a message is shown and End stops the whole application
             ' at once, without returning to the caller.
             DBConnection.Open()
-        Catch FaultInstance1
-            MessageBox.Show(FaultInstance1.Message & "  Network Connection is not established -- see Appendix 2 of the Regit Express Plus Manual." & vbCrLf & vbCrLf & "At:  REThree-53 ", ErrTitle)
+        Catch ex1
+            MessageBox.Show(ex1.Message & "  Network Connection is not established -- see Appendix 2 of the Regit Express Plus Manual." & vbCrLf & vbCrLf & "At:  REThree-53 ", ErrTitle)
             End
         End Try
 
@@ -3517,8 +3516,8 @@ Done:
             ' The UPDATE commits on success and rolls back after the error message otherwise. The
             ' connection is closed in Finally on both paths.
             Trans.Commit()
-        Catch FaultInstance1
-            MessageBox.Show(FaultInstance1.Message & vbCrLf & vbCrLf & "At:  RETwo-53 ", ErrTitle)
+        Catch ex1
+            MessageBox.Show(ex1.Message & vbCrLf & vbCrLf & "At:  RETwo-53 ", ErrTitle)
             Trans.Rollback()
         Finally
             DBConnection.Close()
@@ -3538,7 +3537,7 @@ Done:
         Dim Trans As SQLiteTransaction
         Dim DBConnection As SQLiteConnection
         Dim DBCommand As SQLiteCommand
-        Dim FaultInstance1 As Exception
+        Dim ex1 As Exception
         Dim DBConnectionString As String = ""
 
         ' Tables 0, 5 and 6 live in Receipts.db3, tables 1, 2 and 4 in History.db3, and table 3 in
@@ -3584,8 +3583,8 @@ Done:
             DBCommand.ExecuteNonQuery()
             DBCommand.Dispose()
             Trans.Commit()
-        Catch FaultInstance1
-            MessageBox.Show(FaultInstance1.Message & vbLf & " (PutClearPastQuery)", RegitTitle)
+        Catch ex1
+            MessageBox.Show(ex1.Message & vbLf & " (PutClearPastQuery)", RegitTitle)
             Trans.Rollback()
         Finally
             DBConnection.Close()
@@ -3612,7 +3611,7 @@ Done:
         Dim DBCommand As SQLiteCommand
         Dim DBConnection As SQLiteConnection
         Dim DBreader As SQLiteDataReader
-        Dim FaultInstance1 As Exception
+        Dim ex1 As Exception
         Dim sqlQuery As String = ""
 
         ' The literal "DrawerCheck" is a marker that swaps in this computer's name and forces the
@@ -3662,13 +3661,13 @@ Done:
                 PassBackFromFormString = (NulltoEmpty(DBreader("DescriptionOne")))
                 PassBackFromFormDecimal = (NullToDecimal(DBreader("InventoryQuantity")))
             End If
-        Catch FaultInstance1
+        Catch ex1
             ' A failure with Err 5 is reported to the caller as not found, the same as an empty
             ' result. Any other error shows a message and leaves the flag unchanged.
             If Err.Number = 5 Then
                 PassBackFromFormByte = 1
             Else
-                MessageBox.Show(FaultInstance1.Message & vbCrLf & vbCrLf & "At:   REOne-14 ", ErrTitle)
+                MessageBox.Show(ex1.Message & vbCrLf & vbCrLf & "At:   REOne-14 ", ErrTitle)
             End If
         Finally
             DBreader.Close()
@@ -3696,7 +3695,7 @@ Done:
         Dim DBCommand As SQLiteCommand
         Dim DBreader As SQLiteDataReader
         Dim sqlQuery As String = "SELECT CurrentTotals FROM SalesTotals WHERE Record="
-        Dim RecordNumber As Decimal
+        Dim clearedFlag As Decimal
 
         If DayOrMonth = 0 Then
             sqlQuery = sqlQuery + "308"
@@ -3713,12 +3712,12 @@ Done:
             ' If the record is missing, Read returns False and the Item access below throws. The
             ' catch then returns 1.
             DBreader.Read()
-            RecordNumber = NullToDecimal(DBreader.Item("CurrentTotals"))
-        Catch FaultInstance1 As Exception
+            clearedFlag = NullToDecimal(DBreader.Item("CurrentTotals"))
+        Catch ex1 As Exception
             DBCommand.Dispose()
             DBreader.Close()
             DBConnection.Close()
-            MessageBox.Show(FaultInstance1.Message & " (in sub GetIfCleared.)", ErrTitle)
+            MessageBox.Show(ex1.Message & " (in sub GetIfCleared.)", ErrTitle)
             Return 1
         Finally
             ' modified 4.0.2 r2
@@ -3726,7 +3725,7 @@ Done:
             DBreader.Close()
             DBConnection.Close()
         End Try
-        Return RecordNumber
+        Return clearedFlag
 
     End Function 'GetIfCleared
 
@@ -3885,8 +3884,8 @@ Done:
             DBConnection = New SQLiteConnection(DBConnectionString)
             DBCommand = New SQLiteCommand(sqlQuery, DBConnection)
             DBConnection.Open()
-        Catch FaultInstance1 As Exception
-            MessageBox.Show(FaultInstance1.Message & vbCrLf & vbCrLf & "At:  RETwo-56 ", ErrTitle)
+        Catch ex1 As Exception
+            MessageBox.Show(ex1.Message & vbCrLf & vbCrLf & "At:  RETwo-56 ", ErrTitle)
             Return 1
         Finally
             DBCommand.Dispose()
@@ -3912,7 +3911,7 @@ Done:
         Dim DBCommand As SQLiteCommand
         Dim DBConnection As SQLiteConnection
         Dim DBreader As SQLiteDataReader
-        Dim FaultInstance1 As Exception
+        Dim ex1 As Exception
         Dim sqlQuery As String = ""
 
         Dim DBConnectionString As String = pubConnectionWithFolder & pubTrainMode & "Inventory.db3" & pubConnectWithBusyTimeout
@@ -3938,7 +3937,7 @@ Done:
             EmployeeName = NulltoEmpty(DBreader("ReceiptName"))
             EmployeePassWord = (NulltoEmpty(DBreader("PassWord")))
             EmployeeLevel = (NulltoInteger(DBreader("PasswordLevel")))
-        Catch FaultInstance1
+        Catch ex1
             ' The catch closes the objects itself before returning. Finally then runs again on the
             ' same objects, so these Close and Dispose calls must be safe to repeat.
             DBCommand.Dispose()
@@ -3947,7 +3946,7 @@ Done:
             EmployID = ""
             If Err.Number <> 5 Then
                 ' note Err.number can only be used once per message
-                MessageBox.Show(FaultInstance1.Message & vbCrLf & vbCrLf & "At:  RETwo-57 ", ErrTitle)
+                MessageBox.Show(ex1.Message & vbCrLf & vbCrLf & "At:  RETwo-57 ", ErrTitle)
                 Return 2
             End If
             Return 1
@@ -4030,11 +4029,11 @@ Done:
         Dim DBCommand As SQLiteCommand
         Dim DBConnection As SQLiteConnection
         Dim i As Integer
-        Dim FaultInstance1 As Exception
-        Dim FaultInstance2 As Exception
-        Dim FaultInstance3 As Exception
-        Dim FaultInstance4 As Exception
-        Dim FaultInstance5 As Exception
+        Dim ex1 As Exception
+        Dim ex2 As Exception
+        Dim ex3 As Exception
+        Dim ex4 As Exception
+        Dim ex5 As Exception
         Dim holdLine0 As Decimal
 
         Dim ConnectionString As String = pubConnectionWithFolder & pubTrainMode & "Inventory.db3" & pubConnectWithBusyTimeout
@@ -4071,8 +4070,8 @@ Done:
                         DBCommand.ExecuteNonQuery()
                         DBCommand.Dispose()
                         'no datareader to close here 
-                    Catch FaultInstance1
-                        MessageBox.Show(FaultInstance1.Message & vbCrLf & vbCrLf & "At:  RETwo-58 ", ErrTitle)
+                    Catch ex1
+                        MessageBox.Show(ex1.Message & vbCrLf & vbCrLf & "At:  RETwo-58 ", ErrTitle)
                         DBConnection.Close()
 
                         ' The cash amount is put back before the early exit too, so the caller
@@ -4100,8 +4099,8 @@ Done:
                     DBCommand.ExecuteNonQuery()
                     DBCommand.Dispose()
                     'no data reader to close here 
-                Catch FaultInstance2
-                    MessageBox.Show(FaultInstance2.Message & vbCrLf & vbCrLf & "At:  RETwo-59 ", ErrTitle)
+                Catch ex2
+                    MessageBox.Show(ex2.Message & vbCrLf & vbCrLf & "At:  RETwo-59 ", ErrTitle)
                     DBConnection.Close()
                     Exit Sub
                 Finally
@@ -4121,8 +4120,8 @@ Done:
                 DBCommand.ExecuteNonQuery()
                 DBCommand.Dispose()
                 'no data reader to close here!
-            Catch FaultInstance3
-                MessageBox.Show(FaultInstance3.Message & vbCrLf & vbCrLf & "At:  RETwo-60 ", ErrTitle)
+            Catch ex3
+                MessageBox.Show(ex3.Message & vbCrLf & vbCrLf & "At:  RETwo-60 ", ErrTitle)
                 DBConnection.Close()
                 Exit Sub
             Finally
@@ -4140,8 +4139,8 @@ Done:
                 DBCommand.Dispose()
 
                 'no datareader to close here 
-            Catch FaultInstance4
-                MessageBox.Show(FaultInstance4.Message & vbCrLf & vbCrLf & "At:  RETwo-61 ", ErrTitle)
+            Catch ex4
+                MessageBox.Show(ex4.Message & vbCrLf & vbCrLf & "At:  RETwo-61 ", ErrTitle)
                 DBConnection.Close()
                 Exit Sub
             Finally
@@ -4158,8 +4157,8 @@ Done:
                 DBCommand.ExecuteNonQuery()
                 DBCommand.Dispose()
                 'no datareader to close here 
-            Catch FaultInstance5
-                MessageBox.Show(FaultInstance5.Message & vbCrLf & vbCrLf & "At:  RETwo-62 ", ErrTitle)
+            Catch ex5
+                MessageBox.Show(ex5.Message & vbCrLf & vbCrLf & "At:  RETwo-62 ", ErrTitle)
                 DBConnection.Close()
                 Exit Sub
             Finally
@@ -4206,8 +4205,8 @@ Done:
                 column = "Line" & Trim(column)
                 wptend(i3) = NullToDecimal(DBreader(column))
             Next
-        Catch FaultInstance1 As Exception
-            MessageBox.Show(FaultInstance1.Message & vbCrLf & vbCrLf & "At:  RETwo-63 ", ErrTitle)
+        Catch ex1 As Exception
+            MessageBox.Show(ex1.Message & vbCrLf & vbCrLf & "At:  RETwo-63 ", ErrTitle)
             Exit Sub
         Finally
             ' DBCommand does not have to be closed as it never gets Input
@@ -4427,7 +4426,7 @@ Done:
         Dim sql As String
         Dim mrd1 As SQLiteDataReader
         Dim ConnStr As String
-        Dim WhichFunction As Integer
+        Dim record As Integer
 
         ConnStr = pubConnectionWithFolder & pubTrainMode & "Inventory.db3" & pubConnectWithBusyTimeout
         sql = "SELECT * FROM SalesTotals WHERE Record = 320 OR Record = 340 OR Record = 360"
@@ -4441,12 +4440,12 @@ Done:
         Try
             Do While mrd1.Read() = True
                 ' The record number, not row order, decides which slot is filled.
-                WhichFunction = NulltoInteger(mrd1("Record"))
-                If WhichFunction = 320 Then 'Day 
+                record = NulltoInteger(mrd1("Record"))
+                If record = 320 Then 'Day 
                     pubDayMonthYearPOut(0) = NullToDecimal(mrd1("CurrentTotals"))
-                ElseIf WhichFunction = 340 Then 'Month
+                ElseIf record = 340 Then 'Month
                     pubDayMonthYearPOut(1) = NullToDecimal(mrd1("CurrentTotals"))
-                ElseIf WhichFunction = 360 Then 'Year
+                ElseIf record = 360 Then 'Year
                     pubDayMonthYearPOut(2) = NullToDecimal(mrd1("CurrentTotals"))
                 End If
             Loop
