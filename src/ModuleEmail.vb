@@ -59,22 +59,22 @@ Module ModuleEmail
                 myMail.Subject = "Regit Express Reports"
             End If
             myMail.IsBodyHtml = False
-            Dim m As String
+            Dim body As String
             If TypeEm = 0 Then
                 ' When sys(35) is 1, the custom pubMessageOut text is the receipt body. Otherwise
                 ' a default sentence naming wpinvoice(0) is used.
                 If sys(35) = 1 Then
-                    m = pubMessageOut
+                    body = pubMessageOut
                 Else
-                    m = "Attached is the Receipt from Your Purchase at " & wpinvoice(0) & "."
+                    body = "Attached is the Receipt from Your Purchase at " & wpinvoice(0) & "."
                 End If
 
             ElseIf TypeEm = 1 Then
-                m = "Attached are your Regit Express Reports.  The columns will line up if you change the fonts in Notepad (or whichever editor you are viewing with) to a fixed width font such as 'Courier New'."
+                body = "Attached are your Regit Express Reports.  The columns will line up if you change the fonts in Notepad (or whichever editor you are viewing with) to a fixed width font such as 'Courier New'."
 
             End If
 
-            myMail.Body = m
+            myMail.Body = body
 
             If TypeEm = 0 Then
 
@@ -197,15 +197,11 @@ Module ModuleEmail
     Function GenerateRandomString(ByRef iLength As Integer) As String
         Dim r As New Random
         Dim rReturn As String = ""
-        Dim s As String = ""
-
-        s = "ABCDEFGHIJKLMNPQRSTUVWXYZ0123456789"
-
-        Dim ss() As Char = s.ToCharArray
+        Dim symbols() As Char = "ABCDEFGHIJKLMNPQRSTUVWXYZ0123456789".ToCharArray
 
         For i As Integer = 0 To iLength - 1
             ' Random.Next excludes its upper bound, so the index runs from 0 to 34.
-            rReturn &= ss(r.Next(0, ss.Length))
+            rReturn &= symbols(r.Next(0, symbols.Length))
         Next i
         Return rReturn
     End Function
